@@ -1,0 +1,55 @@
+Partial Class FrmConfiguration
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbxUMTSFault As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPSTNFault As System.Windows.Forms.Label
+    Friend WithEvents cbxPSTNFault As System.Windows.Forms.ComboBox
+    Friend WithEvents lblWifiFault As System.Windows.Forms.Label
+    Friend WithEvents cbxWifiFault As System.Windows.Forms.ComboBox
+    Friend WithEvents lblGeneralFault As System.Windows.Forms.Label
+    Friend WithEvents cbxGeneralFault As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFTCFault As System.Windows.Forms.Label
+    Friend WithEvents cbxFTCFault As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBoxRelaySMS As System.Windows.Forms.GroupBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay7 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay6 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay5 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay1 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRelayActivation5 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelRelay4 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay3 As System.Windows.Forms.Label
+    Friend WithEvents LabelRelay2 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRelayPhoneNumber5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayPhoneNumber6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayPhoneNumber7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayPhoneNumber4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayPhoneNumber3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayDeactivation4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRelayPhoneNumber2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRelayPhoneNumber1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRelayActivation2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxRelaysInverts As System.Windows.Forms.GroupBox
+End Class

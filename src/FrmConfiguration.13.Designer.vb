@@ -1,0 +1,50 @@
+Partial Class FrmConfiguration
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelRelayFollowerCloseDelayUnits As Label
+    Friend WithEvents LabelRelayFollowerOpenDelayUnits As Label
+    Friend WithEvents LabelRelayFollowerPin As Label
+    Friend WithEvents CheckBoxRelayFollowerInvertRelay4 As CheckBox
+    Friend WithEvents TextBoxRelayFollowerCloseDelayRelay4 As TextBox
+    Friend WithEvents TextBoxRelayFollowerOpenDelayRelay4 As TextBox
+    Friend WithEvents LabelRelayFollowerRelay4 As Label
+    Friend WithEvents CheckBoxRelayFollowerInvertRelay3 As CheckBox
+    Friend WithEvents TextBoxRelayFollowerCloseDelayRelay3 As TextBox
+    Friend WithEvents TextBoxRelayFollowerOpenDelayRelay3 As TextBox
+    Friend WithEvents LabelRelayFollowerRelay3 As Label
+    Friend WithEvents CheckBoxRelayFollowerInvertRelay2 As CheckBox
+    Friend WithEvents TextBoxRelayFollowerCloseDelayRelay2 As TextBox
+    Friend WithEvents TextBoxRelayFollowerOpenDelayRelay2 As TextBox
+    Friend WithEvents LabelRelayFollowerRelay2 As Label
+    Friend WithEvents LabelRelayFollowerInvert As Label
+    Friend WithEvents LabelRelayFollowerCloseDelay As Label
+    Friend WithEvents LabelRelayFollowerOpenDelay As Label
+    Friend WithEvents CheckBoxRelayFollowerInvertRelay1 As CheckBox
+    Friend WithEvents TextBoxRelayFollowerCloseDelayRelay1 As TextBox
+    Friend WithEvents TextBoxRelayFollowerOpenDelayRelay1 As TextBox
+    Friend WithEvents LabelRelayFollowerRelay1 As Label
+    Friend WithEvents GroupBoxComEth2 As GroupBox
+    Friend WithEvents LabelEth2Ip As Label
+    Friend WithEvents TextBoxEth2IP As TextBox
+    Friend WithEvents LabelSimPin As Label
+    Friend WithEvents TextBoxSimPin As TextBox
+    Friend WithEvents ComboBoxDialTone As ComboBox
+    Friend WithEvents LabelDialTone As Label
+    Friend WithEvents GroupBoxDefaultKey As GroupBox
+    Friend WithEvents ButtonDefaultKey As Button
+    Friend WithEvents Label72 As Label
+    Friend WithEvents LabelTamperStatus As Label
+    Friend WithEvents ButtonTamperReset As Button
+    Friend WithEvents LabelDiagnosticHeight As Label
+    Friend WithEvents LabelDiagnosticWidth As Label
+    Friend WithEvents ComboBoxEsmiSiaMode As ComboBox
+    Friend WithEvents LabelEsmiSiaMode As Label
+    Friend WithEvents LabelEsmiSettings As Label
+    Friend WithEvents CheckBoxEblTalkSwapModeSerial2 As CheckBox
+    Friend WithEvents ComboBoxSerial2EspaSiaMode As ComboBox
+    Friend WithEvents LabelSerial2EspaSiaMode As Label
+    Friend WithEvents ComboBoxSerial1EspaSiaMode As ComboBox
+    Friend WithEvents LabelSerial1EspaSiaMode As Label
+    Public WithEvents RadioButtonEth2Manual As RadioButton
+    Public WithEvents RadioButtonEth2DHCP As RadioButton
+End Class
