@@ -3,7 +3,7 @@ Imports IRISToolbox.ClsDeviceInfo
 Partial Public Class FrmConfiguration
     Inherits System.Windows.Forms.Form
 
-    Private Sub ButtonChangePassword_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonChangePassword_Click(sender As Object, e As EventArgs) Handles ButtonChangePassword.Click
         Try
             If TextBoxOldPassword.Text = MyDeviceInfo.PasswordCurrent Then
                 If (TextBoxNewPassword.Text.Length >= 6 And TextBoxNewPassword.Text.Length < 32) Then
@@ -42,7 +42,7 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub ButtonDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault.Click
         Try
             If MsgBox("All settings will be lost!  Are you sure you wish to proceed?", MsgBoxStyle.OkCancel, "Default Unit?") = MsgBoxResult.Ok Then
                 With MyDeviceInfo
@@ -124,7 +124,7 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub Buttonreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Buttonreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonreset.Click
         Try
             If MsgBox("Warning! Connection will be lost!  Are you sure you wish to proceed?", MsgBoxStyle.OkCancel, "Reset Unit?") = MsgBoxResult.Ok Then
                 ReceiveData = comms.SendCommand("AT&T15" + vbCr + vbLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
@@ -135,7 +135,7 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub ButtonExportSave_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonExportSave_Click(sender As Object, e As EventArgs) Handles ButtonExportSave.Click
         Try
             If (DisplayTab(tabcomms) AndAlso (Not tabcommsState)) OrElse (DisplayTab(tabalarms) AndAlso (Not tabalarmsState)) OrElse (DisplayTab(tabrelays) AndAlso (Not tabrelaysState)) OrElse (DisplayTab(tabSMS) AndAlso (Not tabSMSState)) Then
                 If MsgBox("Terminal details are not current, we recommend you check your settings before exporting the data. Press OK to Ignore this message.", MsgBoxStyle.OkCancel, "Data Not Current") = MsgBoxResult.Cancel Then
@@ -158,7 +158,7 @@ Partial Public Class FrmConfiguration
     End Sub
 
     'Dims the openfiledialog box for the user, and calls the appropriate function
-    Private Sub ButtonImportLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonImportLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportLoad.Click
         Try
             OpenFileDialog.FileName = ""
             OpenFileDialog.ShowDialog()
@@ -174,7 +174,7 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub ButtonServiceModeContinue_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonServiceModeContinue_Click(sender As Object, e As EventArgs) Handles ButtonServiceModeContinue.Click
         Dim cmd As String = "AT%I98="
         If RadioButtonTelraTixConnect.Checked Then
             cmd &= ClsDiallerFeatures.SERVICE_MODE_TELRATIX_CONNECT_MQTT.ToString()
@@ -261,10 +261,10 @@ Partial Public Class FrmConfiguration
         End If
 
         If TabControl.Contains(tabalarms) Then
-            TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_PINS))
+            TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_ALARMS))
         End If
         If TabControl.Contains(tabpins) Then
-            TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_ALARMS))
+            TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_PINS))
         End If
         If TabControl.Contains(tabpstn) Then
             TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_PSTN))

@@ -12,7 +12,7 @@ Partial Public Class FrmConfiguration
     ''' Polls device status for the open tab. The timer is stopped on entry and restarted in
     ''' Finally, so ticks never overlap and polling resumes even after an error.
     ''' </summary>
-    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
         Try
             Timer.Stop()
 
@@ -119,7 +119,7 @@ Partial Public Class FrmConfiguration
     ''' Checks the open tab's edits, sends them only if they pass, then refreshes the page whether
     ''' or not they were sent.
     ''' </summary>
-    Private Sub UpdateButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UpdateButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonUpdateCommunications.Click, ButtonUpdateDc09TxInterface.Click, ButtonUpdatePanelInterface.Click, ButtonUpdateAlarms.Click, ButtonUpdatePins.Click, ButtonUpdatePSTN.Click, ButtonUpdateRelays.Click, ButtonUpdateMessages.Click
         Try
             Select Case TabControl.SelectedTab.Name
                 Case TABNAME_PASSWORD
@@ -206,7 +206,7 @@ Partial Public Class FrmConfiguration
     ''' Signals the stop event of the live view being left. Any other tab marks a tab change unless
     ''' this switch is being cancelled.
     ''' </summary>
-    Private Sub TabControl_Deselecting(sender As Object, e As TabControlCancelEventArgs)
+    Private Sub TabControl_Deselecting(sender As Object, e As TabControlCancelEventArgs) Handles TabControl.Deselecting
 
         If TabControl.SelectedTab Is Nothing = False Then
 
@@ -243,7 +243,7 @@ Partial Public Class FrmConfiguration
     ''' Sends the start commands for a live view and unlocks the tabs for it. Other tabs are locked
     ''' while their data loads.
     ''' </summary>
-    Private Sub TabControl_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl.SelectedIndexChanged
 
         Try
             SyncLock objLock

@@ -16,7 +16,7 @@ Partial Public Class FrmConfiguration
     ''' Runs on the worker thread. The argument is an array whose element 0 is the data direction
     ''' and element 1 is the kind of data requested. CurrentName picks which tab's data is loaded.
     ''' </summary>
-    Private Sub BackgroundWorker_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BackgroundWorker_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker.DoWork
 
         Try
 
@@ -218,7 +218,7 @@ Partial Public Class FrmConfiguration
 
     End Sub
 
-    Private Sub BackgroundWorker_ProgressChanged(sender As System.Object, e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub BackgroundWorker_ProgressChanged(sender As System.Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker.ProgressChanged
 
         Try
 
@@ -332,7 +332,7 @@ Partial Public Class FrmConfiguration
     ''' Runs after DoWork finishes. Tabs are unlocked only after a full load. A status poll
     ''' refreshes the status display and leaves the tab lock state unchanged.
     ''' </summary>
-    Private Sub BackgroundWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub BackgroundWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker.RunWorkerCompleted
 
         Try
 

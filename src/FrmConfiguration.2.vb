@@ -400,7 +400,7 @@ Partial Public Class FrmConfiguration
         Me.ProgressBarAlarms.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarAlarms.Location = New System.Drawing.Point(185, 590)
         Me.ProgressBarAlarms.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarAlarms.Maximum = 14
+        Me.ProgressBarAlarms.Maximum = 100
         Me.ProgressBarAlarms.Name = "ProgressBarAlarms"
         Me.ProgressBarAlarms.Size = New System.Drawing.Size(710, 25)
         Me.ProgressBarAlarms.Step = 7
@@ -705,7 +705,7 @@ Partial Public Class FrmConfiguration
         Me.ProgressBarPins.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarPins.Location = New System.Drawing.Point(61, 486)
         Me.ProgressBarPins.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarPins.Maximum = 14
+        Me.ProgressBarPins.Maximum = 100
         Me.ProgressBarPins.Name = "ProgressBarPins"
         Me.ProgressBarPins.Size = New System.Drawing.Size(710, 25)
         Me.ProgressBarPins.Step = 7
@@ -951,7 +951,7 @@ Partial Public Class FrmConfiguration
         Me.ProgressBarPSTN.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarPSTN.Location = New System.Drawing.Point(61, 446)
         Me.ProgressBarPSTN.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarPSTN.Maximum = 14
+        Me.ProgressBarPSTN.Maximum = 100
         Me.ProgressBarPSTN.Name = "ProgressBarPSTN"
         Me.ProgressBarPSTN.Size = New System.Drawing.Size(710, 25)
         Me.ProgressBarPSTN.Step = 7

@@ -9,7 +9,7 @@ Partial Public Class FrmConfiguration
 
 #Region "FORM SETUP"
 
-    Private Sub FrmConfiguration_Leave(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub FrmConfiguration_Leave(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         Try
             'Is the active tab Diagnostics or MMI or Events?
@@ -40,7 +40,7 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub FrmConfiguration_Disposed(sender As Object, e As EventArgs)
+    Private Sub FrmConfiguration_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         CancelRunningTasks()
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class FrmConfiguration
 
     End Sub
 
-    Private Sub FrmConfiguration_Load(sender As Object, e As EventArgs)
+    Private Sub FrmConfiguration_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
             ' With AddExtension set, ".Txt" is appended when the user types a file name without an
@@ -134,7 +134,7 @@ Partial Public Class FrmConfiguration
 
     End Sub
 
-    Private Sub FrmConfiguration_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmConfiguration_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         ' The pages are cached here while they are all still in the TabControl. Pages removed
         ' later can then be inserted again from these fields. Item returns Nothing for a name that
@@ -648,7 +648,7 @@ DEVICE_IDENTIFICATION_END:
 
 #Region "BUTTON FUNCTIONALITY"
 
-    Private Sub ButtonContinue_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonContinue_Click(sender As Object, e As EventArgs) Handles ButtonContinue.Click
 
         Try
 
@@ -662,7 +662,7 @@ DEVICE_IDENTIFICATION_END:
 
     End Sub
 
-    Private Sub TextBoxPassword_Enter(sender As Object, e As EventArgs)
+    Private Sub TextBoxPassword_Enter(sender As Object, e As EventArgs) Handles TextBoxPassword.Enter
 
         ' The field is cleared and masked on every entry, so a half-typed password is discarded
         ' when focus returns.

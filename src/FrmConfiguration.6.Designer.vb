@@ -180,7 +180,7 @@ Partial Class FrmConfiguration
         Me.ProgressBarRelay.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarRelay.Location = New System.Drawing.Point(61, 695)
         Me.ProgressBarRelay.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarRelay.Maximum = 14
+        Me.ProgressBarRelay.Maximum = 100
         Me.ProgressBarRelay.Name = "ProgressBarRelay"
         Me.ProgressBarRelay.Size = New System.Drawing.Size(710, 25)
         Me.ProgressBarRelay.Step = 7

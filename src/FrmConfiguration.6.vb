@@ -35,7 +35,7 @@ Partial Public Class FrmConfiguration
     ''' If the tab holds edits made since it was last displayed, the user must confirm leaving.
     ''' Choosing Cancel sets the cancel field.
     ''' </summary>
-    Private Sub TabPagePanelInterface_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TabPagePanelInterface_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TabPagePanelInterface.Validating
         If (Not tabpanelState) AndAlso (MsgBox("Panel Interface information is not up to date, are you sure you would like to leave this page?", vbOKCancel, "Update Information") <> vbOK) Then
             cancel = True
         End If

@@ -89,7 +89,7 @@ Partial Class FrmConfiguration
         Me.ProgressBarMessaging.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarMessaging.Location = New System.Drawing.Point(61, 446)
         Me.ProgressBarMessaging.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarMessaging.Maximum = 14
+        Me.ProgressBarMessaging.Maximum = 100
         Me.ProgressBarMessaging.Name = "ProgressBarMessaging"
         Me.ProgressBarMessaging.Size = New System.Drawing.Size(710, 25)
         Me.ProgressBarMessaging.Step = 7
@@ -572,7 +572,7 @@ Partial Class FrmConfiguration
         Me.ProgressBarAdditional.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.ProgressBarAdditional.Location = New System.Drawing.Point(99, 376)
         Me.ProgressBarAdditional.MarqueeAnimationSpeed = 10000
-        Me.ProgressBarAdditional.Maximum = 14
+        Me.ProgressBarAdditional.Maximum = 100
         Me.ProgressBarAdditional.Name = "ProgressBarAdditional"
         Me.ProgressBarAdditional.Size = New System.Drawing.Size(658, 25)
         Me.ProgressBarAdditional.Step = 7

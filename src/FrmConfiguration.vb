@@ -243,8 +243,8 @@ Partial Public Class FrmConfiguration
     Friend WithEvents RadioButtonIRISStandard As RadioButton
     Friend WithEvents ButtonServiceModeContinue As Button
     Friend WithEvents LabelMode As Label
-    Friend WithEvents LabelAddSecureConnectInstructions As Label
-    Friend WithEvents LabelAddSecureLinkInstructions As Label
+    Friend WithEvents LabelTelraTixConnectInstructions As Label
+    Friend WithEvents LabelTelraTixLinkInstructions As Label
     Friend WithEvents GroupBoxExtraFeatures As GroupBox
     Friend WithEvents CheckBoxTamperInput As CheckBox
     Friend WithEvents LabelExtraFeatures As Label

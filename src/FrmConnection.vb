@@ -81,6 +81,8 @@ Public Class FrmConnection
             Dim ConState As New ListViewItem.ListViewSubItem
             Dim lvoColl As ManagementObjectCollection
             Dim lvo As ManagementObject
+            Dim valid As Boolean
+            Try
             Dim OSearch As New Management.ManagementObjectSearcher("Select * from Win32_PnPEntity")
             lvoColl = OSearch.Get
             Dim SerialName As String
@@ -123,7 +125,7 @@ Public Class FrmConnection
 
             ' valid stays True only for a USB row whose name matches no current device. Any other
             ' row type turns it False on the first device, so only USB rows are removed here.
-            Dim valid As Boolean = True
+            valid = True
             Dim lvi As ListViewItem
             For Each lvi In ListViewPorts.Items
                 Try
@@ -148,6 +150,9 @@ Public Class FrmConnection
                     log.ErrorLogging(ex, "")
                 End Try
             Next
+
+            Catch ex As NotImplementedException
+            End Try
 
             If CheckBoxSerialPorts.Checked = True Then
                 For Each sPort As String In My.Computer.Ports.SerialPortNames
