@@ -337,7 +337,7 @@ Partial Public Class FrmConfiguration
 				If Features.ISDN Then
 					If File.Contains("MSN Telephone Number:") Then
 						splitString = File.Split(New Char() {":"c})
-						DI.GPRSPassword = Trim(splitString(1))
+						DI.ISDNMSNNumber = Trim(splitString(1))
 					ElseIf File.Contains("ISDN Trouble Reporting Via Relay: True") Then
 						DI.RelaySettings += Features.RELAY_MASK_ISDN
 						DI.ISDNRelay = True

@@ -151,6 +151,11 @@ Partial Public Class FrmConfiguration
                         ' Connection data is always fetched. Every other section below is fetched
                         ' only when its tab is displayed.
                         RefreshConnectionData()
+                        RefreshNtpAlternativePool()
+
+                        If DisplayTab(tabdc09tx) Then
+                            RefreshDc09TxData()
+                        End If
 
                         ' Progress is reported after each section even when that tab was skipped,
                         ' so the bar still reaches 100.
