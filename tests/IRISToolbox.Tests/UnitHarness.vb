@@ -18,7 +18,7 @@ Public Class UnitHarness
     Public ReadOnly Messages As New List(Of String)
     Public Form As FrmConfiguration
     Private ReadOnly unit As Process
-    Private ReadOnly unitLog As New Text.StringBuilder
+    Private ReadOnly unitOutput As New Text.StringBuilder
     Private WithEvents dialogWatcher As New Timer With {.Interval = 100}
 
     Public Shared ReadOnly Root As String = FindRoot()
@@ -40,8 +40,8 @@ Public Class UnitHarness
         unit = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" 127.0.0.1 {CType(listener.LocalEndpoint, IPEndPoint).Port} ""{seed}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}}
         AddHandler unit.OutputDataReceived, Sub(s, e)
-                                                 SyncLock unitLog
-                                                     unitLog.AppendLine(e.Data)
+                                                 SyncLock unitOutput
+                                                     unitOutput.AppendLine(e.Data)
                                                  End SyncLock
                                              End Sub
         unit.Start()
@@ -60,8 +60,8 @@ Public Class UnitHarness
     ''' <summary>What the stand-in printed: each command it received and its answer.</summary>
     Public ReadOnly Property UnitLog As String
         Get
-            SyncLock unitLog
-                Return unitLog.ToString
+            SyncLock unitOutput
+                Return unitOutput.ToString
             End SyncLock
         End Get
     End Property
