@@ -153,6 +153,7 @@ Partial Public Class FrmConfiguration
         tabMMI = TabControl.TabPages.Item(TABNAME_MMI)
         tabAdditional = TabControl.TabPages.Item(TABNAME_ADDITIONAL)
         tabEvent = TabControl.TabPages.Item(TABNAME_EVENT)
+        DynamicTabs(0)
 
         RefreshPage()
 
@@ -589,6 +590,8 @@ DEVICE_IDENTIFICATION_END:
                         Me.TabControl.TabPages.Insert(0, tabservicemode)
                         Me.TabControl.SelectedTab = TabControl.TabPages.Item(TABNAME_SERVICEMODE)
                         Me.TabControl.TabPages.Remove(TabControl.TabPages.Item(TABNAME_PASSWORD))
+                        ' Mono leaves a page inserted in front of the selected one hidden.
+                        tabservicemode.Show()
                         Timer.Start()
 
                     Else

@@ -19,4 +19,18 @@ Public Class StartupTests
             Assert.True(form.TabControl.TabPages.ContainsKey("TabPageDc09Transmission"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub UnitWithoutServiceModeAsksForItFirst()
+        Using unit As New UnitHarness("%I98=0")
+            Dim form = unit.Open(loggedIn:=False)
+            form.TextBoxPassword.Text = UnitHarness.Password
+            form.ButtonContinue.PerformClick()
+            unit.WaitFor(Function() form.TabControl.SelectedTab.Name = "TabPageServiceMode" AndAlso form.ButtonServiceModeContinue.Visible)
+            form.RadioButtonIRISEsim.Checked = True
+            form.ButtonServiceModeContinue.PerformClick()
+            unit.WaitFor(Function() form.TabControl.SelectedTab.Name = "TabPageCommunications")
+            Assert.Contains("<- AT%I98=" & ClsDiallerFeatures.SERVICE_MODE_IRIS_ESIM, unit.UnitLog)
+        End Using
+    End Sub
 End Class

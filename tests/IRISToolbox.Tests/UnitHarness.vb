@@ -31,11 +31,13 @@ Public Class UnitHarness
         Return folder.FullName
     End Function
 
-    Public Sub New()
+    ''' <param name="seedLines">Register lines added to the stand-in's seed (a later line wins).</param>
+    Public Sub New(ParamArray seedLines As String())
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim seed As String = Path.GetTempFileName()
         File.Copy(Path.Combine(Root, "stubs", "UnitStandIn", "seed.txt"), seed, True)
+        File.AppendAllLines(seed, seedLines)
         Dim exe As String = Path.Combine(Root, "stubs", "UnitStandIn", "bin", "Debug", "net48", "UnitStandIn.exe")
         unit = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" 127.0.0.1 {CType(listener.LocalEndpoint, IPEndPoint).Port} ""{seed}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}}
