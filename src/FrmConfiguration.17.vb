@@ -30,9 +30,10 @@ Partial Public Class FrmConfiguration
         MyConnectionInfo = connection
         MyDeviceInfo = connection.Device
         DesiredDeviceInfo = New ClsDeviceInfo
-        DiagnosticsThread = New Threading.Thread(AddressOf StartDiagnosticsLoop)
-        MMIThread = New Threading.Thread(AddressOf StartMMILoop)
-        EventThread = New Threading.Thread(AddressOf StartEventLoop)
+        ' Not started: a tab switch reads IsAlive before any stream has run.
+        DiagnosticsThread = New Threading.Thread(Sub() Return)
+        MMIThread = New Threading.Thread(Sub() Return)
+        EventThread = New Threading.Thread(Sub() Return)
     End Sub
 
     ''' <summary>
@@ -46,25 +47,13 @@ Partial Public Class FrmConfiguration
 
             Select Case CurrentName
                 Case TABNAME_DIAGNOSTICS
-                    If Not DiagnosticsThread.IsAlive Then
-                        DiagnosticsThread = New Threading.Thread(AddressOf StartDiagnosticsLoop)
-                        DiagnosticsThread.IsBackground = True
-                        DiagnosticsThread.Start()
-                    End If
+                    StartStream(DiagnosticsThread, Sub() comms.StartDiagnostics(MyConnectionInfo.ConnectionType))
                 Case TABNAME_MMI
                     HighRes = Features.HasHighResScreen
                     Display_MMI_Capture()
-                    If Not MMIThread.IsAlive Then
-                        MMIThread = New Threading.Thread(AddressOf StartMMILoop)
-                        MMIThread.IsBackground = True
-                        MMIThread.Start()
-                    End If
+                    StartStream(MMIThread, Sub() comms.StartMMI(MyConnectionInfo.ConnectionType))
                 Case TABNAME_EVENT
-                    If Not EventThread.IsAlive Then
-                        EventThread = New Threading.Thread(AddressOf StartEventLoop)
-                        EventThread.IsBackground = True
-                        EventThread.Start()
-                    End If
+                    StartStream(EventThread, Sub() comms.StartEvent(MyConnectionInfo.ConnectionType))
                 Case Else
                     If BackgroundWorker.IsBusy Then
                         DoRefresh = True
@@ -77,15 +66,13 @@ Partial Public Class FrmConfiguration
         End Try
     End Sub
 
-    Private Sub StartDiagnosticsLoop()
-        comms.StartDiagnostics(MyConnectionInfo.ConnectionType)
-    End Sub
-
-    Private Sub StartMMILoop()
-        comms.StartMMI(MyConnectionInfo.ConnectionType)
-    End Sub
-
-    Private Sub StartEventLoop()
-        comms.StartEvent(MyConnectionInfo.ConnectionType)
+    ''' <summary>
+    ''' Runs a live tab's stream loop on its own thread unless it is running already.
+    ''' </summary>
+    Private Sub StartStream(ByRef stream As Threading.Thread, ByVal streamLoop As Threading.ThreadStart)
+        If Not stream.IsAlive Then
+            stream = New Threading.Thread(streamLoop) With {.IsBackground = True}
+            stream.Start()
+        End If
     End Sub
 End Class
