@@ -472,6 +472,8 @@ Partial Public Class FrmConfiguration
 
             End Select
 
+            BackGroundStateChange()
+
         Catch ex As Exception
 
             log.ErrorLogging(ex, "")
