@@ -396,9 +396,9 @@ Partial Public Class FrmConfiguration
 
                                 Else
                                     'Set to default values
-                                    MyDeviceInfo.UnitIP = "0.0.0.0"
-                                    MyDeviceInfo.SubnetMask = "0.0.0.0"
-                                    MyDeviceInfo.GatewayIP = "0.0.0.0"
+                                    MyDeviceInfo.WiFiUnitIP = "0.0.0.0"
+                                    MyDeviceInfo.WiFiSubnetMask = "0.0.0.0"
+                                    MyDeviceInfo.WiFiGatewayIP = "0.0.0.0"
                                 End If
                             End If
 
