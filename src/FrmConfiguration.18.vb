@@ -301,7 +301,12 @@ Partial Public Class FrmConfiguration
         End If
         CleanResponse(ReceiveData, False)
         If ipAddress Then
-            validation.ConverttoDottedIP(ReceiveData)
+            ' An address may be followed by its mask, as in the status replies
+            ReceiveData = Split(Trim(ReceiveData), " ")(0)
+            ' A dotted address of 12 characters, such as 192.168.1.10, is already dotted
+            If Not ReceiveData.Contains(".") Then
+                validation.ConverttoDottedIP(ReceiveData)
+            End If
         End If
         Return ReceiveData
     End Function
@@ -312,6 +317,8 @@ Partial Public Class FrmConfiguration
     ''' </summary>
     Private Sub DisplayConnectionInformation()
         Try
+            ' The change handlers leave the tab marked current while the form is being filled
+            FormLoad = True
             With MyDeviceInfo
                 ' Alarm receiving centre
                 TextBoxAccountName.Text = .Account
@@ -393,7 +400,8 @@ Partial Public Class FrmConfiguration
                     If ComboBoxCellularMode.Items.Count = 0 Then
                         ' 255 stands for roaming with technology 0, as ValidateConnectionData reads it
                         Dim cellularModes As New Dictionary(Of Integer, String)
-                        cellularModes.Add(255, "Auto")
+                        cellularModes.Add(0, "Auto")
+                        cellularModes.Add(255, "Auto (Enhanced Roaming)")
                         If Not Features.CellularModeAutoOnly Then
                             cellularModes.Add(1, "2G Only")
                             cellularModes.Add(2, "3G Only")
@@ -440,6 +448,8 @@ Partial Public Class FrmConfiguration
             ConnectionFormChanged(Me, EventArgs.Empty)
         Catch ex As Exception
             log.ErrorLogging(ex, "")
+        Finally
+            FormLoad = False
         End Try
     End Sub
 
@@ -517,7 +527,7 @@ Partial Public Class FrmConfiguration
     ''' paths to DesiredDeviceInfo and enables what the choices enable.
     ''' </summary>
     Private Sub ConnectionFormChanged(sender As Object, e As EventArgs) Handles CheckBoxEthernetPath.CheckedChanged, CheckBoxGPRSPath.CheckedChanged, CheckBoxPSTNPath.CheckedChanged, CheckBoxWiFiPath.CheckedChanged, RadioButtonDc09.CheckedChanged, RadioButtonIris.CheckedChanged, RadioButtonEth2DHCP.CheckedChanged, RadioButtonEth2Manual.CheckedChanged, TextBoxEth2IP.TextChanged, TextBoxSimPin.TextChanged, TextBoxWifiSSID.TextChanged
-        If Not Environment.StackTrace.Contains("IRISToolbox.FrmConfiguration.DisplayConnectionInformation") Then
+        If Not FormLoad Then
             tabcommsState = False
         End If
 

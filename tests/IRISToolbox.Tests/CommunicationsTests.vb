@@ -1,0 +1,53 @@
+Public Class CommunicationsTests
+    ''' <summary>Opens the Communications tab with the status poll stopped, so only the test talks to the unit.</summary>
+    Private Shared Function OpenCommunications(unit As UnitHarness) As FrmConfiguration
+        Dim form = unit.Open()
+        CType(unit.Field("_Timer"), Timer).Stop()
+        unit.WaitIdle()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub SettingsAreReadEditedWrittenAndReadBack()
+        Using unit As New UnitHarness
+            Dim form = OpenCommunications(unit)
+            Assert.Equal("1234", form.TextBoxAccountName.Text)
+            Assert.Equal("192.168.1.200", form.TextBoxIrisArcIP.Text)
+            Assert.Equal("192.168.1.10", form.TextBoxEth1IP.Text)
+            Assert.False(form.CheckBoxEthernetPath.Checked)
+            Assert.True(CBool(unit.Field("tabcommsState")))
+
+            form.TextBoxAccountName.Text = "5678"
+            form.TextBoxIrisArcIP.Text = "10.1.2.3"
+            form.CheckBoxEthernetPath.Checked = True
+            Assert.False(CBool(unit.Field("tabcommsState")))
+            form.ButtonUpdateCommunications.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("<- AT%i13=""5678""", unit.UnitLog)
+            Assert.Contains("<- AT%i12=""010001002003""", unit.UnitLog)
+            Assert.Contains("<- AT%I25=1" & Environment.NewLine, unit.UnitLog)
+
+            form.TextBoxAccountName.Text = ""
+            form.TextBoxIrisArcIP.Text = ""
+            form.CheckBoxEthernetPath.Checked = False
+            form.ButtonRefreshCommunications.PerformClick()
+            unit.WaitIdle()
+            Assert.Equal("5678", form.TextBoxAccountName.Text)
+            Assert.Equal("10.1.2.3", form.TextBoxIrisArcIP.Text)
+            Assert.True(form.CheckBoxEthernetPath.Checked)
+            Assert.True(CBool(unit.Field("tabcommsState")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnInvalidAddressIsRefusedAndNothingIsWritten()
+        Using unit As New UnitHarness
+            Dim form = OpenCommunications(unit)
+            form.TextBoxIrisArcIP.Text = "300.1.2.3"
+            form.ButtonUpdateCommunications.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("Invalid data detected Please check your desired settings and try again", unit.Messages)
+            Assert.DoesNotContain("<- AT%i13=", unit.UnitLog)
+        End Using
+    End Sub
+End Class
