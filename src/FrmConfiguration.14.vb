@@ -394,6 +394,8 @@ Partial Public Class FrmConfiguration
                     btnCancelLog.Visible = DiallerFirmwareGreaterThanOrEqualTo("2.9.0")
                 End If
                 If TabControl.Contains(tabwelcome) Then
+                    ' Mono raises no SelectedIndexChanged when the selected page is removed: move off it first.
+                    TabControl.SelectedIndex = 1
                     TabControl.TabPages.Remove(TabControl.TabPages(TABNAME_PASSWORD))
                 End If
                 Me.Size = New System.Drawing.Size(1150, 790)
