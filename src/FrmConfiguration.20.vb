@@ -334,7 +334,8 @@ Partial Public Class FrmConfiguration
 
     ''' <summary>
     ''' Reads what DisplayPanelInterfaceStatus shows: the tamper state (-1 when it cannot be read)
-    ''' and the Incert 2+/3 mode that allows its reset. Runs on every status poll of this tab.
+    ''' and the Incert 2+/3 mode that allows its reset. Runs on every status poll of this tab. As in
+    ''' RefreshConnectionStatus, an "OK" with no value leaves the previous value in place.
     ''' </summary>
     Private Sub RefreshPanelInterfaceStatus()
         Try
@@ -344,7 +345,7 @@ Partial Public Class FrmConfiguration
                     ReceiveData = .SendCommand("AT%T7?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         CleanResponse(ReceiveData, True)
-                        MyDeviceInfo.TamperStat = CInt(ReceiveData)
+                        If Trim(ReceiveData).Length > 0 Then MyDeviceInfo.TamperStat = CInt(ReceiveData)
                     Else
                         MyDeviceInfo.TamperStat = -1
                     End If
@@ -357,7 +358,7 @@ Partial Public Class FrmConfiguration
                     ReceiveData = .SendCommand("AT%I93?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         CleanResponse(ReceiveData, True)
-                        MyDeviceInfo.Incert23Mode = CBool(ReceiveData)
+                        If Trim(ReceiveData).Length > 0 Then MyDeviceInfo.Incert23Mode = CBool(ReceiveData)
                     End If
                 End If
             End With
