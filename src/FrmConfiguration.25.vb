@@ -1,0 +1,226 @@
+Partial Public Class FrmConfiguration
+    Inherits Form
+
+#Region "Messaging"
+
+    ''' <summary>
+    ''' Runs on the BackgroundWorker thread. Reads the SMS messaging settings into MyDeviceInfo,
+    ''' one query per setting, and lists every failed setting to the operator at the end.
+    ''' Registers: %S1 to %S4 line-fail numbers, %S5 line-fail message, %S6 line-restore message,
+    ''' %S7 to %S10 alarm-call numbers, %S11 alarm-call message.
+    ''' </summary>
+    Private Sub RefreshMessagingData()
+
+        Dim errMsg As New System.Text.StringBuilder
+        Dim cc As ClsComms
+
+        Try
+            cc = comms
+
+            ' Verify access level
+            If CheckPassword() Then
+
+                ' Disable GSM and Status Updates
+                ReceiveData = cc.SendCommand("ATE0V1%I1=0" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+
+                For i As Integer = 0 To 3
+
+                    ' Query Line Fail Number
+                    Try
+                        ReceiveData = cc.SendCommand("AT%S" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        If ReceiveData.Contains("OK") Then
+                            CleanResponse(ReceiveData, False)
+                            MyDeviceInfo.MessagingLineFailNumber(i) = ReceiveData
+                        Else
+                            Throw New IRISDataReceivedException
+                        End If
+                    Catch ex As IRISDataReceivedException
+                        errMsg.AppendLine("Line Fail Number " & CStr(i + 1))
+                    End Try
+
+                    ' Query Alarm Call Number
+                    Try
+                        ReceiveData = cc.SendCommand("AT%S" & CStr(i + 7) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        If ReceiveData.Contains("OK") Then
+                            CleanResponse(ReceiveData, False)
+                            MyDeviceInfo.MessagingAlarmCallNumber(i) = ReceiveData
+                        Else
+                            Throw New IRISDataReceivedException
+                        End If
+                    Catch ex As IRISDataReceivedException
+                        errMsg.AppendLine("Alarm Call Number " & CStr(i + 1))
+                    End Try
+
+                    BackgroundWorker.ReportProgress(100 / 7 * (i + 1))
+                Next
+
+                ' Query Line Fail Message
+                Try
+                    ReceiveData = cc.SendCommand("AT%S5?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If ReceiveData.Contains("OK") Then
+                        CleanResponse(ReceiveData, False)
+                        MyDeviceInfo.MessagingLineFail = ReceiveData
+                    Else
+                        Throw New IRISDataReceivedException
+                    End If
+                Catch ex As IRISDataReceivedException
+                    errMsg.AppendLine("Line Fail Message")
+                End Try
+
+                BackgroundWorker.ReportProgress(100 / 7 * 5)
+
+                ' Query Line Restore Message
+                Try
+                    ReceiveData = cc.SendCommand("AT%S6?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If ReceiveData.Contains("OK") Then
+                        CleanResponse(ReceiveData, False)
+                        MyDeviceInfo.MessagingLineRestore = ReceiveData
+                    Else
+                        Throw New IRISDataReceivedException
+                    End If
+                Catch ex As IRISDataReceivedException
+                    errMsg.AppendLine("Line Restore Message")
+                End Try
+
+                BackgroundWorker.ReportProgress(100 / 7 * 6)
+
+                ' Query Alarm Call Message
+                Try
+                    ReceiveData = cc.SendCommand("AT%S11?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If ReceiveData.Contains("OK") Then
+                        CleanResponse(ReceiveData, False)
+                        MyDeviceInfo.MessagingAlarmCall = ReceiveData
+                    Else
+                        Throw New IRISDataReceivedException
+                    End If
+                Catch ex As IRISDataReceivedException
+                    errMsg.AppendLine("Alarm Call Message")
+                End Try
+
+                BackgroundWorker.ReportProgress(100)
+
+                ' Notify the operator if some information could not be retrieved
+                If errMsg.Length > 0 Then
+                    Dim s As New System.Text.StringBuilder
+
+                    s.AppendLine("The following information could not be recovered:" & vbCrLf)
+                    s.AppendLine(errMsg.ToString)
+                    s.AppendLine("You may be able to recover this data by clicking the " &
+                                 """Refresh From Connected Terminal"" button.")
+                    MsgBox(s.ToString)
+                Else
+                    tabSMSState = True
+                End If
+
+            Else
+                TabControl.Invoke(New DelegatePasswordFail(AddressOf PasswordFail))
+            End If
+
+            cc = Nothing
+
+        Catch ex As Exception
+            log.ErrorLogging(ex, "")
+            BackgroundWorker.ReportProgress(100)
+        End Try
+    End Sub
+
+    Private Sub DisplayMessagingInformation()
+        Try
+            TextBoxLineFailNumber1.Text = MyDeviceInfo.MessagingLineFailNumber(0)
+            TextBoxLineFailNumber2.Text = MyDeviceInfo.MessagingLineFailNumber(1)
+            TextBoxLineFailNumber3.Text = MyDeviceInfo.MessagingLineFailNumber(2)
+            TextBoxLineFailNumber4.Text = MyDeviceInfo.MessagingLineFailNumber(3)
+            TextBoxLineFailMessage.Text = MyDeviceInfo.MessagingLineFail
+            TextBoxLineRestoreMessage.Text = MyDeviceInfo.MessagingLineRestore
+            TextBoxAlarmCallNumber1.Text = MyDeviceInfo.MessagingAlarmCallNumber(0)
+            TextBoxAlarmCallNumber2.Text = MyDeviceInfo.MessagingAlarmCallNumber(1)
+            TextBoxAlarmCallNumber3.Text = MyDeviceInfo.MessagingAlarmCallNumber(2)
+            TextBoxAlarmCallNumber4.Text = MyDeviceInfo.MessagingAlarmCallNumber(3)
+            TextBoxAlarmCallMessage.Text = MyDeviceInfo.MessagingAlarmCall
+        Catch ex As Exception
+            log.ErrorLogging(ex, "")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Copies the form into DesiredDeviceInfo and returns False at the first invalid field: a
+    ''' number that fails ValidatePhoneNumber, or a message holding a double quote, which would
+    ''' end the quoted text sent to the unit.
+    ''' </summary>
+    Private Function ValidateMessagingData() As Boolean
+        Dim lineFailNumbers() As TextBox = {TextBoxLineFailNumber1, TextBoxLineFailNumber2, TextBoxLineFailNumber3, TextBoxLineFailNumber4}
+        Dim alarmCallNumbers() As TextBox = {TextBoxAlarmCallNumber1, TextBoxAlarmCallNumber2, TextBoxAlarmCallNumber3, TextBoxAlarmCallNumber4}
+        Try
+            With DesiredDeviceInfo
+                For i As Integer = 0 To 3
+                    If validation.ValidatePhoneNumber(RTrim(lineFailNumbers(i).Text)) Then
+                        .MessagingLineFailNumber(i) = RTrim(lineFailNumbers(i).Text)
+                    Else
+                        Return False
+                    End If
+                    If validation.ValidatePhoneNumber(RTrim(alarmCallNumbers(i).Text)) Then
+                        .MessagingAlarmCallNumber(i) = RTrim(alarmCallNumbers(i).Text)
+                    Else
+                        Return False
+                    End If
+                Next
+
+                If TextBoxLineFailMessage.Text.Contains("""") Or TextBoxLineRestoreMessage.Text.Contains("""") Or TextBoxAlarmCallMessage.Text.Contains("""") Then
+                    Return False
+                End If
+                .MessagingLineFail = TextBoxLineFailMessage.Text
+                .MessagingLineRestore = TextBoxLineRestoreMessage.Text
+                .MessagingAlarmCall = TextBoxAlarmCallMessage.Text
+            End With
+            Return True
+        Catch ex As Exception
+            log.ErrorLogging(ex, "")
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Sends the messaging settings held in DesiredDeviceInfo, one command per setting, each
+    ''' value between double quotes. A command without "OK" only leaves the bar short.
+    ''' </summary>
+    Private Sub UpdateMessagingData()
+        Try
+            If CheckPassword() = True Then
+
+                Me.ProgressBarMessaging.Maximum = 100
+                Me.ProgressBarMessaging.Value = 0
+                Me.ProgressBarMessaging.Visible = True
+
+                With comms
+
+                    receivedata = .SendCommand("ATE0V1%I1=0" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+
+                    For i As Integer = 0 To 3
+                        receivedata = .SendCommand("AT%S" & CStr(i + 1) & "=""" & DesiredDeviceInfo.MessagingLineFailNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
+                        receivedata = .SendCommand("AT%S" & CStr(i + 7) & "=""" & DesiredDeviceInfo.MessagingAlarmCallNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
+                    Next
+
+                    receivedata = .SendCommand("AT%S5=""" & DesiredDeviceInfo.MessagingLineFail & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
+                    receivedata = .SendCommand("AT%S6=""" & DesiredDeviceInfo.MessagingLineRestore & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
+                    receivedata = .SendCommand("AT%S11=""" & DesiredDeviceInfo.MessagingAlarmCall & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
+                End With
+
+                Me.ProgressBarMessaging.Visible = False
+            End If
+        Catch ex As Exception
+            log.ErrorLogging(ex, "")
+        End Try
+    End Sub
+
+    Private Sub ButtonRefreshMessages_Click(sender As Object, e As EventArgs) Handles ButtonRefreshMessages.Click
+        RefreshPage()
+    End Sub
+
+#End Region
+
+End Class
