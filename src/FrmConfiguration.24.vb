@@ -6,10 +6,11 @@ Partial Public Class FrmConfiguration
     ''' <summary>
     ''' Runs on the BackgroundWorker thread. Reads each relay setting that the device's Features
     ''' allow into MyDeviceInfo, one query per setting, and lists every failed setting to the
-    ''' operator at the end. Relay registers: %R1 trouble mask, %R2 inverts, %R3 to %R9 the
-    ''' Ethernet, poll, PSTN, UMTS, Wi-Fi, general and FTC fault relays; for relay n (1 = A) %R1n
-    ''' SMS number, %R2n activation, %R3n deactivation, %R4n function, %R5n follower pin, %R6n and
-    ''' %R7n open delay and units, %R8n and %R9n close delay and units, %R10n follower invert.
+    ''' operator at the end. Relay registers: %I201 trouble mask, %I202 inverts, %I203 to %I209
+    ''' the Ethernet, poll, PSTN, UMTS, Wi-Fi, general and FTC fault relays; for relay n (1 = A)
+    ''' %I21n SMS number, %I22n activation, %I23n deactivation, %I24n function, %I25n follower
+    ''' pin, %I26n and %I27n open delay and units, %I28n and %I29n close delay and units, %I30n
+    ''' follower invert.
     ''' </summary>
     Private Sub RefreshRelayData()
 
@@ -36,38 +37,38 @@ Partial Public Class FrmConfiguration
                 ' hold one trouble mask made of the RELAY_MASK bits.
                 If Features.IsTouchNG Then
                     If Features.Ethernet Then
-                        value = QueryRelaySetting(cc, "AT%R3?", "Ethernet Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I203?", "Ethernet Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.EthFaultRelay = CInt(value)
                     End If
-                    value = QueryRelaySetting(cc, "AT%R4?", "Poll Fault Relay", errMsg)
+                    value = QueryRelaySetting(cc, "AT%I204?", "Poll Fault Relay", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.PollFaultRelay = CInt(value)
                     If Features.PSTN Then
-                        value = QueryRelaySetting(cc, "AT%R5?", "PSTN Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I205?", "PSTN Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.PSTNFaultRelay = CInt(value)
                     End If
                     If Features.GPRS Then
-                        value = QueryRelaySetting(cc, "AT%R6?", "UMTS Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I206?", "UMTS Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.UMTSFaultRelay = CInt(value)
                     End If
                     If Features.WiFi Then
-                        value = QueryRelaySetting(cc, "AT%R7?", "WiFi Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I207?", "WiFi Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.WifiFaultRelay = CInt(value)
                     End If
                     If Features.HasGeneralFaultRelay Then
-                        value = QueryRelaySetting(cc, "AT%R8?", "General Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I208?", "General Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.GeneralFaultRelay = CInt(value)
                     End If
                     If Features.HasFTCFaultRelay Then
-                        value = QueryRelaySetting(cc, "AT%R9?", "FTC Fault Relay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I209?", "FTC Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.FTCFaultRelay = CInt(value)
                     End If
                 Else
-                    value = QueryRelaySetting(cc, "AT%R1?", "Relay Trouble Reporting", errMsg)
+                    value = QueryRelaySetting(cc, "AT%I201?", "Relay Trouble Reporting", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.RelaySettings = CInt(value)
                 End If
 
                 If Features.HasRelayInverts Then
-                    value = QueryRelaySetting(cc, "AT%R2?", "Relay Inverts", errMsg)
+                    value = QueryRelaySetting(cc, "AT%I202?", "Relay Inverts", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.RelayInverts = CInt(value)
                 End If
 
@@ -80,31 +81,31 @@ Partial Public Class FrmConfiguration
                     Dim relay As String = "Relay " & Chr(65 + i)
 
                     If Features.GPRS Then
-                        value = QueryRelaySetting(cc, "AT%R1" & n & "?", relay & " SMS Number", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I21" & n & "?", relay & " SMS Number", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayCallNumber(i) = value
-                        value = QueryRelaySetting(cc, "AT%R2" & n & "?", relay & " Activation Message", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I22" & n & "?", relay & " Activation Message", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayActivation(i) = value
-                        value = QueryRelaySetting(cc, "AT%R3" & n & "?", relay & " Deactivation Message", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I23" & n & "?", relay & " Deactivation Message", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayDeactivation(i) = value
                     End If
 
                     If Features.HasRelayFunction Then
-                        value = QueryRelaySetting(cc, "AT%R4" & n & "?", relay & " Function", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I24" & n & "?", relay & " Function", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFunction(i) = CInt(value)
                     End If
 
                     If Features.HasRelayFollowers Then
-                        value = QueryRelaySetting(cc, "AT%R5" & n & "?", relay & " Follower Pin", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I25" & n & "?", relay & " Follower Pin", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerPinRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%R6" & n & "?", relay & " Follower Open Delay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I26" & n & "?", relay & " Follower Open Delay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerOpenDelayRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%R7" & n & "?", relay & " Follower Open Delay Units", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I27" & n & "?", relay & " Follower Open Delay Units", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerOpenDelayUnitsRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%R8" & n & "?", relay & " Follower Close Delay", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I28" & n & "?", relay & " Follower Close Delay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerCloseDelayRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%R9" & n & "?", relay & " Follower Close Delay Units", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I29" & n & "?", relay & " Follower Close Delay Units", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerCloseDelayUnitsRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%R10" & n & "?", relay & " Follower Invert", errMsg)
+                        value = QueryRelaySetting(cc, "AT%I30" & n & "?", relay & " Follower Invert", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerInvertRelay(i) = CBool(value)
                     End If
 
@@ -159,13 +160,13 @@ Partial Public Class FrmConfiguration
     End Function
 
     ''' <summary>
-    ''' Polls the live relay states: RelayStatus holds bit i set while relay i is closed.
+    ''' Polls the live relay states (%I200): RelayStatus holds bit i set while relay i is closed.
     ''' </summary>
     Private Sub RefreshRelayStatus()
         Try
             With comms
                 'Request relay status
-                ReceiveData = .SendCommand("AT%R0?" & vbCrLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
+                ReceiveData = .SendCommand("AT%I200?" & vbCrLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
                 ' A reply without "OK" leaves the previous status in place.
                 If ReceiveData.Contains("OK") Then
                     CleanResponse(ReceiveData, True)
@@ -277,38 +278,38 @@ Partial Public Class FrmConfiguration
 
                     If Features.IsTouchNG Then
                         If Features.Ethernet Then
-                            receivedata = .SendCommand("AT%R3=" & DesiredDeviceInfo.EthFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I203=" & DesiredDeviceInfo.EthFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
-                        receivedata = .SendCommand("AT%R4=" & DesiredDeviceInfo.PollFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        receivedata = .SendCommand("AT%I204=" & DesiredDeviceInfo.PollFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         If Features.PSTN Then
-                            receivedata = .SendCommand("AT%R5=" & DesiredDeviceInfo.PSTNFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I205=" & DesiredDeviceInfo.PSTNFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                         If Features.GPRS Then
-                            receivedata = .SendCommand("AT%R6=" & DesiredDeviceInfo.UMTSFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I206=" & DesiredDeviceInfo.UMTSFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                         If Features.WiFi Then
-                            receivedata = .SendCommand("AT%R7=" & DesiredDeviceInfo.WifiFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I207=" & DesiredDeviceInfo.WifiFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                         If Features.HasGeneralFaultRelay And MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
-                            receivedata = .SendCommand("AT%R8=" & DesiredDeviceInfo.GeneralFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I208=" & DesiredDeviceInfo.GeneralFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                         If Features.HasFTCFaultRelay Then
-                            receivedata = .SendCommand("AT%R9=" & DesiredDeviceInfo.FTCFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I209=" & DesiredDeviceInfo.FTCFaultRelay & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                     Else
-                        receivedata = .SendCommand("AT%R1=" & DesiredDeviceInfo.RelaySettings & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        receivedata = .SendCommand("AT%I201=" & DesiredDeviceInfo.RelaySettings & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                     End If
 
                     If Features.HasRelayInverts Then
-                        receivedata = .SendCommand("AT%R2=" & DesiredDeviceInfo.RelayInverts & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        receivedata = .SendCommand("AT%I202=" & DesiredDeviceInfo.RelayInverts & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                     End If
 
@@ -319,26 +320,26 @@ Partial Public Class FrmConfiguration
 
                         If Features.GPRS Then
                             ' The texts go between double quotes exactly as stored.
-                            receivedata = .SendCommand("AT%R1" & n & "=""" & DesiredDeviceInfo.RelayCallNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I21" & n & "=""" & DesiredDeviceInfo.RelayCallNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R2" & n & "=""" & DesiredDeviceInfo.RelayActivation(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I22" & n & "=""" & DesiredDeviceInfo.RelayActivation(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R3" & n & "=""" & DesiredDeviceInfo.RelayDeactivation(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I23" & n & "=""" & DesiredDeviceInfo.RelayDeactivation(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
 
                         If Features.HasRelayFollowers Then
-                            receivedata = .SendCommand("AT%R5" & n & "=" & DesiredDeviceInfo.RelayFollowerPinRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I25" & n & "=" & DesiredDeviceInfo.RelayFollowerPinRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R6" & n & "=" & DesiredDeviceInfo.RelayFollowerOpenDelayRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I26" & n & "=" & DesiredDeviceInfo.RelayFollowerOpenDelayRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R7" & n & "=" & DesiredDeviceInfo.RelayFollowerOpenDelayUnitsRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I27" & n & "=" & DesiredDeviceInfo.RelayFollowerOpenDelayUnitsRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R8" & n & "=" & DesiredDeviceInfo.RelayFollowerCloseDelayRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I28" & n & "=" & DesiredDeviceInfo.RelayFollowerCloseDelayRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R9" & n & "=" & DesiredDeviceInfo.RelayFollowerCloseDelayUnitsRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I29" & n & "=" & DesiredDeviceInfo.RelayFollowerCloseDelayUnitsRelay(i) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
-                            receivedata = .SendCommand("AT%R10" & n & "=" & Convert.ToInt32(DesiredDeviceInfo.RelayFollowerInvertRelay(i)) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                            receivedata = .SendCommand("AT%I30" & n & "=" & Convert.ToInt32(DesiredDeviceInfo.RelayFollowerInvertRelay(i)) & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                             If receivedata.Contains("OK") Then Me.ProgressBarRelay.Increment(100.0 / Steps)
                         End If
                     Next

@@ -6,8 +6,8 @@ Partial Public Class FrmConfiguration
     ''' <summary>
     ''' Runs on the BackgroundWorker thread. Reads the SMS messaging settings into MyDeviceInfo,
     ''' one query per setting, and lists every failed setting to the operator at the end.
-    ''' Registers: %S1 to %S4 line-fail numbers, %S5 line-fail message, %S6 line-restore message,
-    ''' %S7 to %S10 alarm-call numbers, %S11 alarm-call message.
+    ''' Registers: %I311 to %I314 line-fail numbers, %I315 line-fail message, %I316 line-restore
+    ''' message, %I321 to %I324 alarm-call numbers, %I325 alarm-call message.
     ''' </summary>
     Private Sub RefreshMessagingData()
 
@@ -27,7 +27,7 @@ Partial Public Class FrmConfiguration
 
                     ' Query Line Fail Number
                     Try
-                        ReceiveData = cc.SendCommand("AT%S" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        ReceiveData = cc.SendCommand("AT%I31" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If ReceiveData.Contains("OK") Then
                             CleanResponse(ReceiveData, False)
                             MyDeviceInfo.MessagingLineFailNumber(i) = ReceiveData
@@ -40,7 +40,7 @@ Partial Public Class FrmConfiguration
 
                     ' Query Alarm Call Number
                     Try
-                        ReceiveData = cc.SendCommand("AT%S" & CStr(i + 7) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        ReceiveData = cc.SendCommand("AT%I32" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If ReceiveData.Contains("OK") Then
                             CleanResponse(ReceiveData, False)
                             MyDeviceInfo.MessagingAlarmCallNumber(i) = ReceiveData
@@ -56,7 +56,7 @@ Partial Public Class FrmConfiguration
 
                 ' Query Line Fail Message
                 Try
-                    ReceiveData = cc.SendCommand("AT%S5?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    ReceiveData = cc.SendCommand("AT%I315?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         CleanResponse(ReceiveData, False)
                         MyDeviceInfo.MessagingLineFail = ReceiveData
@@ -71,7 +71,7 @@ Partial Public Class FrmConfiguration
 
                 ' Query Line Restore Message
                 Try
-                    ReceiveData = cc.SendCommand("AT%S6?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    ReceiveData = cc.SendCommand("AT%I316?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         CleanResponse(ReceiveData, False)
                         MyDeviceInfo.MessagingLineRestore = ReceiveData
@@ -86,7 +86,7 @@ Partial Public Class FrmConfiguration
 
                 ' Query Alarm Call Message
                 Try
-                    ReceiveData = cc.SendCommand("AT%S11?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    ReceiveData = cc.SendCommand("AT%I325?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         CleanResponse(ReceiveData, False)
                         MyDeviceInfo.MessagingAlarmCall = ReceiveData
@@ -196,17 +196,17 @@ Partial Public Class FrmConfiguration
                     receivedata = .SendCommand("ATE0V1%I1=0" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
 
                     For i As Integer = 0 To 3
-                        receivedata = .SendCommand("AT%S" & CStr(i + 1) & "=""" & DesiredDeviceInfo.MessagingLineFailNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        receivedata = .SendCommand("AT%I31" & CStr(i + 1) & "=""" & DesiredDeviceInfo.MessagingLineFailNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
-                        receivedata = .SendCommand("AT%S" & CStr(i + 7) & "=""" & DesiredDeviceInfo.MessagingAlarmCallNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                        receivedata = .SendCommand("AT%I32" & CStr(i + 1) & "=""" & DesiredDeviceInfo.MessagingAlarmCallNumber(i) & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                         If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
                     Next
 
-                    receivedata = .SendCommand("AT%S5=""" & DesiredDeviceInfo.MessagingLineFail & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    receivedata = .SendCommand("AT%I315=""" & DesiredDeviceInfo.MessagingLineFail & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
-                    receivedata = .SendCommand("AT%S6=""" & DesiredDeviceInfo.MessagingLineRestore & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    receivedata = .SendCommand("AT%I316=""" & DesiredDeviceInfo.MessagingLineRestore & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
-                    receivedata = .SendCommand("AT%S11=""" & DesiredDeviceInfo.MessagingAlarmCall & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+                    receivedata = .SendCommand("AT%I325=""" & DesiredDeviceInfo.MessagingAlarmCall & """" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
                     If receivedata.Contains("OK") Then Me.ProgressBarMessaging.Increment(9)
                 End With
 
