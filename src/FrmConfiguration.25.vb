@@ -181,11 +181,12 @@ Partial Public Class FrmConfiguration
 
     ''' <summary>
     ''' Sends the messaging settings held in DesiredDeviceInfo, one command per setting, each
-    ''' value between double quotes. A command without "OK" only leaves the bar short.
+    ''' value between double quotes. A command without "OK" only leaves the bar short. Units
+    ''' without cellular have no SMS messaging, as ImportLoad and DisplayTab assume, and get nothing.
     ''' </summary>
     Private Sub UpdateMessagingData()
         Try
-            If CheckPassword() = True Then
+            If Features.GPRS AndAlso CheckPassword() = True Then
 
                 Me.ProgressBarMessaging.Maximum = 100
                 Me.ProgressBarMessaging.Value = 0
