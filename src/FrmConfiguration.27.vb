@@ -247,7 +247,7 @@ Partial Public Class FrmConfiguration
     ''' A value inside a pin or relay line: neither the line's colons nor its equals signs.
     ''' </summary>
     Private Function Clean(ByVal value As String) As String
-        Return Convert.ToString(value).Replace(":", "").Replace("=", "")
+        Return If(value, "").Replace(":", "").Replace("=", "")
     End Function
 
     ''' <summary>
