@@ -1,5 +1,0 @@
-' PLACEHOLDER: replaced by the real code of its tab; deleted when that lands.
-Partial Public Class FrmConfiguration
-    Private Sub RefreshDc09TxData()
-    End Sub
-End Class
