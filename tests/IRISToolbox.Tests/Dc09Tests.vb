@@ -1,7 +1,7 @@
 Public Class Dc09Tests
     <Fact>
     Public Sub ReadsANewKeyAndCopiedIpSettingsBackAfterTheUpdate()
-        Using unit As New UnitHarness
+        Using unit As New UnitHarness("%I25=11")
             Dim form = unit.Open("TabPageDc09Transmission")
             Assert.Equal("192.168.1.201", form.TextBoxDc09TxIpMainAddress.Text)
             Assert.Equal("10.20.30.201", form.TextBoxDc09TxCellularMainAddress.Text)
@@ -34,7 +34,7 @@ Public Class Dc09Tests
 
     <Fact>
     Public Sub AKeyOfTheWrongLengthIsRefused()
-        Using unit As New UnitHarness
+        Using unit As New UnitHarness("%I25=11")
             Dim form = unit.Open("TabPageDc09Transmission")
             form.ComboBoxDc09TxEncryption.SelectedValue = 2
             form.TextBoxDc09TxEncryptionKey.Text = "00112233445566778899AABBCCDDEEFF"
