@@ -49,9 +49,9 @@ Partial Public Class FrmConfiguration
     End Sub
 
     ''' <summary>
-    ''' Draws a screen frame: 128 x 64 pixels (256 x 128 when HighRes), one bit a pixel, each byte
-    ''' a column of 8 pixels with the top one in bit 0, rows of 8 pixels one after the other. Each
-    ''' pixel is drawn PixelSize wide on a 32-bit bitmap, which TakeScreenshot can draw on.
+    ''' Draws a screen frame: 128 x 64 pixels (256 x 128 when HighRes), rows top to bottom, left to
+    ''' right, one bit a pixel, most significant bit first, 1 = pixel on. Each pixel is drawn
+    ''' PixelSize wide on a 32-bit bitmap, which TakeScreenshot can draw on.
     ''' </summary>
     Private Sub DisplayMMI(ByVal Frame As Byte())
 
@@ -69,7 +69,8 @@ Partial Public Class FrmConfiguration
             gr.Clear(Color.White)
             For y As Integer = 0 To rows - 1
                 For x As Integer = 0 To columns - 1
-                    If (DisplayBuffer((y \ 8) * columns + x) And (1 << (y Mod 8))) <> 0 Then
+                    Dim pixel As Integer = y * columns + x
+                    If (DisplayBuffer(pixel \ 8) And (&H80 >> (pixel Mod 8))) <> 0 Then
                         gr.FillRectangle(Brushes.Black, x * PixelSize, y * PixelSize, PixelSize, PixelSize)
                     End If
                 Next
