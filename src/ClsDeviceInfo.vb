@@ -192,6 +192,7 @@ Public Class ClsDeviceInfo
     Public Paths As Integer
     Public PinEnables As Integer
     Public PinTamperResult As Integer
+    Public PinStatus As Integer
     Public PollFaultRelay As Integer
     Public PollStat As Integer
     Public RS232Port1Baud As Integer
