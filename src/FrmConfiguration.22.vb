@@ -93,7 +93,7 @@ Partial Public Class FrmConfiguration
                 End If
                 reply = QueryPinSetting("AT%I182?", "Input Inverts", errMsg)
                 If reply IsNot Nothing Then SplitPinMask(CInt(reply), MyDeviceInfo.PinInvert)
-                reply = QueryPinSetting("AT%T7?", "Tamper Monitors", errMsg)
+                reply = QueryPinSetting("AT%T9?", "Tamper Monitors", errMsg)
                 If reply IsNot Nothing Then
                     MyDeviceInfo.PinTamperResult = CInt(reply)
                     SplitPinMask(MyDeviceInfo.PinTamperResult, MyDeviceInfo.PinTamperMonitor)
@@ -354,7 +354,7 @@ Partial Public Class FrmConfiguration
                 Next
                 SendPinSetting("AT%I181=" & .PinEnables)
                 SendPinSetting("AT%I182=" & JoinPinMask(.PinInvert))
-                SendPinSetting("AT%T7=" & .PinTamperResult)
+                SendPinSetting("AT%T9=" & .PinTamperResult)
                 SendPinSetting("AT%I183=" & JoinPinMask(.AlarmMessageEnabled))
             End With
 
