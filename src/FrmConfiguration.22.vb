@@ -183,7 +183,7 @@ Partial Public Class FrmConfiguration
                     Case ClsDeviceInfo.AlarmProtocols.SMS
                         LabelFirstColumn.Text = .SMSPhonePrompt
                         LabelSecondColumn.Text = .SMSMessagePrompt
-                        LabelThirdColumn.Text = "Restore " & .SMSMessageRestore
+                        LabelThirdColumn.Text = "Restore"
                     Case ClsDeviceInfo.AlarmProtocols.CID
                         LabelFirstColumn.Text = .CIDEventPrompt
                         LabelSecondColumn.Text = .CIDGroupPrompt

@@ -247,7 +247,7 @@ Public Class InputPinConfiguration
         End Set
     End Property
 
-    ' Column prompts, shown by the form in the column headers.
+    ' Column prompts: ChangeFormat shows them in the column headers (the SMS restore column reads Restore).
     Public Property CIDEventPrompt As String
     Public Property CIDGroupPrompt As String
     Public Property CIDZonePrompt As String
