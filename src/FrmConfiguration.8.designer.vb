@@ -150,7 +150,7 @@ Partial Class FrmConfiguration
         Me.cbxCommandEntry.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
         Me.cbxCommandEntry.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.cbxCommandEntry.FormattingEnabled = True
-        Me.cbxCommandEntry.Location = New System.Drawing.Point(54, -120)
+        Me.cbxCommandEntry.Location = New System.Drawing.Point(54, 649)
         Me.cbxCommandEntry.MaxDropDownItems = 10
         Me.cbxCommandEntry.Name = "cbxCommandEntry"
         Me.cbxCommandEntry.Size = New System.Drawing.Size(613, 23)
@@ -206,7 +206,7 @@ Partial Class FrmConfiguration
         Me.Label23.AutoSize = True
         Me.Label23.Font = New System.Drawing.Font("Arial", 10.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label23.ForeColor = System.Drawing.Color.CornflowerBlue
-        Me.Label23.Location = New System.Drawing.Point(51, -141)
+        Me.Label23.Location = New System.Drawing.Point(51, 628)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(170, 18)
         Me.Label23.TabIndex = 45
@@ -279,7 +279,7 @@ Partial Class FrmConfiguration
         Me.RichTextBoxTerminalScreen.Name = "RichTextBoxTerminalScreen"
         Me.RichTextBoxTerminalScreen.ReadOnly = True
         Me.RichTextBoxTerminalScreen.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
-        Me.RichTextBoxTerminalScreen.Size = New System.Drawing.Size(1056, 129)
+        Me.RichTextBoxTerminalScreen.Size = New System.Drawing.Size(1056, 560)
         Me.RichTextBoxTerminalScreen.TabIndex = 10
         Me.RichTextBoxTerminalScreen.Text = ""
         '
@@ -964,7 +964,7 @@ Partial Class FrmConfiguration
         Me.RichTextBoxEventLog.Name = "RichTextBoxEventLog"
         Me.RichTextBoxEventLog.ReadOnly = True
         Me.RichTextBoxEventLog.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
-        Me.RichTextBoxEventLog.Size = New System.Drawing.Size(1110, 129)
+        Me.RichTextBoxEventLog.Size = New System.Drawing.Size(1110, 600)
         Me.RichTextBoxEventLog.TabIndex = 4
         Me.RichTextBoxEventLog.Text = ""
         Me.RichTextBoxEventLog.WordWrap = False
