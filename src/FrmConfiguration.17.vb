@@ -75,4 +75,33 @@ Partial Public Class FrmConfiguration
             stream.Start()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Tells the operator which settings a refresh could not read; True when it read them all.
+    ''' </summary>
+    Private Function ReportUnrecovered(ByVal errMsg As System.Text.StringBuilder) As Boolean
+        If errMsg.Length = 0 Then Return True
+        MsgBox("The following information could not be recovered:" & vbCrLf & vbCrLf & errMsg.ToString & vbCrLf &
+               "You may be able to recover this data by clicking the ""Refresh From Connected Terminal"" button.")
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Sends one query and returns the cleaned reply. A reply without OK adds the setting's
+    ''' name to errMsg and returns Nothing, so the caller keeps the previous value.
+    ''' </summary>
+    Private Function QuerySetting(command As String, name As String, errMsg As System.Text.StringBuilder) As String
+        Try
+            ReceiveData = comms.SendCommand(command & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
+            If ReceiveData.Contains("OK") Then
+                CleanResponse(ReceiveData, False)
+                Return ReceiveData
+            Else
+                Throw New IRISDataReceivedException
+            End If
+        Catch ex As IRISDataReceivedException
+            errMsg.AppendLine(name)
+            Return Nothing
+        End Try
+    End Function
 End Class

@@ -177,18 +177,7 @@ Partial Public Class FrmConfiguration
 
                 BackgroundWorker.ReportProgress(100)
 
-                ' Notify the operator if some information could not be retrieved
-                If errMsg.Length > 0 Then
-                    Dim s As New System.Text.StringBuilder
-
-                    s.AppendLine("The following information could not be recovered:" & vbCrLf)
-                    s.AppendLine(errMsg.ToString)
-                    s.AppendLine("You may be able to recover this data by clicking the " &
-                                 """Refresh From Connected Terminal"" button.")
-                    MsgBox(s.ToString)
-                Else
-                    tabalarmsState = True
-                End If
+                If ReportUnrecovered(errMsg) Then tabalarmsState = True
 
             Else
                 TabControl.Invoke(New DelegatePasswordFail(AddressOf PasswordFail))

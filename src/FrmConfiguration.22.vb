@@ -35,25 +35,6 @@ Partial Public Class FrmConfiguration
     End Sub
 
     ''' <summary>
-    ''' Sends one pin query and returns the cleaned reply. A reply without OK adds the setting's
-    ''' name to errMsg and returns Nothing, so the caller keeps the previous value.
-    ''' </summary>
-    Private Function QueryPinSetting(command As String, name As String, errMsg As System.Text.StringBuilder) As String
-        Try
-            ReceiveData = comms.SendCommand(command & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-            If ReceiveData.Contains("OK") Then
-                CleanResponse(ReceiveData, False)
-                Return ReceiveData
-            Else
-                Throw New IRISDataReceivedException
-            End If
-        Catch ex As IRISDataReceivedException
-            errMsg.AppendLine(name)
-            Return Nothing
-        End Try
-    End Function
-
-    ''' <summary>
     ''' Runs on the BackgroundWorker thread. Reads each pin's format (^F), message (^A), restore
     ''' message (^B, non-combined only), SMS number (^C, SMS pins only) and pull up/down option
     ''' (^P), then the four masks, into MyDeviceInfo. Failed settings are listed to the operator.
@@ -67,52 +48,43 @@ Partial Public Class FrmConfiguration
 
                 For i As Integer = 0 To Features.number_of_pins - 1
                     Dim n As String = (i + 1).ToString
-                    reply = QueryPinSetting("AT^F" & n & "?", "Pin " & n & " Format", errMsg)
+                    reply = QuerySetting("AT^F" & n & "?", "Pin " & n & " Format", errMsg)
                     If reply IsNot Nothing Then MyDeviceInfo.AlarmFormat(i) = CInt(reply)
-                    reply = QueryPinSetting("AT^A" & n & "?", "Pin " & n & " Alarm Message", errMsg)
+                    reply = QuerySetting("AT^A" & n & "?", "Pin " & n & " Alarm Message", errMsg)
                     If reply IsNot Nothing Then MyDeviceInfo.AlarmMessage(i) = reply
                     If Not Features.UsesCombinedAlarms Then
-                        reply = QueryPinSetting("AT^B" & n & "?", "Pin " & n & " Restore Message", errMsg)
+                        reply = QuerySetting("AT^B" & n & "?", "Pin " & n & " Restore Message", errMsg)
                         If reply IsNot Nothing Then MyDeviceInfo.RestoreMessage(i) = reply
                     End If
                     If MyDeviceInfo.AlarmFormat(i) = ClsDeviceInfo.AlarmProtocols.SMS Then
-                        reply = QueryPinSetting("AT^C" & n & "?", "Pin " & n & " Telephone Number", errMsg)
+                        reply = QuerySetting("AT^C" & n & "?", "Pin " & n & " Telephone Number", errMsg)
                         If reply IsNot Nothing Then MyDeviceInfo.AlarmCallNumber(i) = reply
                     End If
                     If Features.HasPinPullUpDownOption Then
-                        reply = QueryPinSetting("AT^P" & n & "?", "Pin " & n & " Pull Up/Down", errMsg)
+                        reply = QuerySetting("AT^P" & n & "?", "Pin " & n & " Pull Up/Down", errMsg)
                         If reply IsNot Nothing Then MyDeviceInfo.PinPullUpDownOption(i) = CInt(reply)
                     End If
                     BackgroundWorker.ReportProgress(100 / (Features.number_of_pins + 1) * (i + 1))
                 Next
 
-                reply = QueryPinSetting("AT%I181?", "Inputs Enabled", errMsg)
+                reply = QuerySetting("AT%I181?", "Inputs Enabled", errMsg)
                 If reply IsNot Nothing Then
                     MyDeviceInfo.PinEnables = CInt(reply)
                     SplitPinMask(MyDeviceInfo.PinEnables, MyDeviceInfo.PinEnabled)
                 End If
-                reply = QueryPinSetting("AT%I182?", "Input Inverts", errMsg)
+                reply = QuerySetting("AT%I182?", "Input Inverts", errMsg)
                 If reply IsNot Nothing Then SplitPinMask(CInt(reply), MyDeviceInfo.PinInvert)
-                reply = QueryPinSetting("AT%T9?", "Tamper Monitors", errMsg)
+                reply = QuerySetting("AT%T9?", "Tamper Monitors", errMsg)
                 If reply IsNot Nothing Then
                     MyDeviceInfo.PinTamperResult = CInt(reply)
                     SplitPinMask(MyDeviceInfo.PinTamperResult, MyDeviceInfo.PinTamperMonitor)
                 End If
-                reply = QueryPinSetting("AT%I183?", "Alarm Message Enableds", errMsg)
+                reply = QuerySetting("AT%I183?", "Alarm Message Enableds", errMsg)
                 If reply IsNot Nothing Then SplitPinMask(CInt(reply), MyDeviceInfo.AlarmMessageEnabled)
 
                 BackgroundWorker.ReportProgress(100)
 
-                If errMsg.Length > 0 Then
-                    Dim s As New System.Text.StringBuilder
-                    s.AppendLine("The following information could not be recovered:" & vbCrLf)
-                    s.AppendLine(errMsg.ToString)
-                    s.AppendLine("You may be able to recover this data by clicking the " &
-                                 """Refresh From Connected Terminal"" button.")
-                    MsgBox(s.ToString)
-                Else
-                    tabpinsState = True
-                End If
+                If ReportUnrecovered(errMsg) Then tabpinsState = True
             Else
                 TabControl.Invoke(New DelegatePasswordFail(AddressOf PasswordFail))
             End If

@@ -29,7 +29,7 @@ Partial Public Class FrmConfiguration
 
                 ' Mode 7 (EN54-21) reserves relays A and B, which DisplayRelayInformation locks.
                 If Features.HasExtraFeatures Then
-                    value = QueryRelaySetting(cc, "AT%T8?", "Extra Features", errMsg)
+                    value = QuerySetting("AT%T8?", "Extra Features", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.ExtraFeatures = CInt(value)
                 End If
 
@@ -37,38 +37,38 @@ Partial Public Class FrmConfiguration
                 ' hold one trouble mask made of the RELAY_MASK bits.
                 If Features.IsTouchNG Then
                     If Features.Ethernet Then
-                        value = QueryRelaySetting(cc, "AT%I203?", "Ethernet Fault Relay", errMsg)
+                        value = QuerySetting("AT%I203?", "Ethernet Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.EthFaultRelay = CInt(value)
                     End If
-                    value = QueryRelaySetting(cc, "AT%I204?", "Poll Fault Relay", errMsg)
+                    value = QuerySetting("AT%I204?", "Poll Fault Relay", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.PollFaultRelay = CInt(value)
                     If Features.PSTN Then
-                        value = QueryRelaySetting(cc, "AT%I205?", "PSTN Fault Relay", errMsg)
+                        value = QuerySetting("AT%I205?", "PSTN Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.PSTNFaultRelay = CInt(value)
                     End If
                     If Features.GPRS Then
-                        value = QueryRelaySetting(cc, "AT%I206?", "UMTS Fault Relay", errMsg)
+                        value = QuerySetting("AT%I206?", "UMTS Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.UMTSFaultRelay = CInt(value)
                     End If
                     If Features.WiFi Then
-                        value = QueryRelaySetting(cc, "AT%I207?", "WiFi Fault Relay", errMsg)
+                        value = QuerySetting("AT%I207?", "WiFi Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.WifiFaultRelay = CInt(value)
                     End If
                     If Features.HasGeneralFaultRelay Then
-                        value = QueryRelaySetting(cc, "AT%I208?", "General Fault Relay", errMsg)
+                        value = QuerySetting("AT%I208?", "General Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.GeneralFaultRelay = CInt(value)
                     End If
                     If Features.HasFTCFaultRelay Then
-                        value = QueryRelaySetting(cc, "AT%I209?", "FTC Fault Relay", errMsg)
+                        value = QuerySetting("AT%I209?", "FTC Fault Relay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.FTCFaultRelay = CInt(value)
                     End If
                 Else
-                    value = QueryRelaySetting(cc, "AT%I201?", "Relay Trouble Reporting", errMsg)
+                    value = QuerySetting("AT%I201?", "Relay Trouble Reporting", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.RelaySettings = CInt(value)
                 End If
 
                 If Features.HasRelayInverts Then
-                    value = QueryRelaySetting(cc, "AT%I202?", "Relay Inverts", errMsg)
+                    value = QuerySetting("AT%I202?", "Relay Inverts", errMsg)
                     If value IsNot Nothing Then MyDeviceInfo.RelayInverts = CInt(value)
                 End If
 
@@ -81,31 +81,31 @@ Partial Public Class FrmConfiguration
                     Dim relay As String = "Relay " & Chr(65 + i)
 
                     If Features.GPRS Then
-                        value = QueryRelaySetting(cc, "AT%I21" & n & "?", relay & " SMS Number", errMsg)
+                        value = QuerySetting("AT%I21" & n & "?", relay & " SMS Number", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayCallNumber(i) = value
-                        value = QueryRelaySetting(cc, "AT%I22" & n & "?", relay & " Activation Message", errMsg)
+                        value = QuerySetting("AT%I22" & n & "?", relay & " Activation Message", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayActivation(i) = value
-                        value = QueryRelaySetting(cc, "AT%I23" & n & "?", relay & " Deactivation Message", errMsg)
+                        value = QuerySetting("AT%I23" & n & "?", relay & " Deactivation Message", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayDeactivation(i) = value
                     End If
 
                     If Features.HasRelayFunction Then
-                        value = QueryRelaySetting(cc, "AT%I24" & n & "?", relay & " Function", errMsg)
+                        value = QuerySetting("AT%I24" & n & "?", relay & " Function", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFunction(i) = CInt(value)
                     End If
 
                     If Features.HasRelayFollowers Then
-                        value = QueryRelaySetting(cc, "AT%I25" & n & "?", relay & " Follower Pin", errMsg)
+                        value = QuerySetting("AT%I25" & n & "?", relay & " Follower Pin", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerPinRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%I26" & n & "?", relay & " Follower Open Delay", errMsg)
+                        value = QuerySetting("AT%I26" & n & "?", relay & " Follower Open Delay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerOpenDelayRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%I27" & n & "?", relay & " Follower Open Delay Units", errMsg)
+                        value = QuerySetting("AT%I27" & n & "?", relay & " Follower Open Delay Units", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerOpenDelayUnitsRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%I28" & n & "?", relay & " Follower Close Delay", errMsg)
+                        value = QuerySetting("AT%I28" & n & "?", relay & " Follower Close Delay", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerCloseDelayRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%I29" & n & "?", relay & " Follower Close Delay Units", errMsg)
+                        value = QuerySetting("AT%I29" & n & "?", relay & " Follower Close Delay Units", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerCloseDelayUnitsRelay(i) = CInt(value)
-                        value = QueryRelaySetting(cc, "AT%I30" & n & "?", relay & " Follower Invert", errMsg)
+                        value = QuerySetting("AT%I30" & n & "?", relay & " Follower Invert", errMsg)
                         If value IsNot Nothing Then MyDeviceInfo.RelayFollowerInvertRelay(i) = CBool(value)
                     End If
 
@@ -114,18 +114,7 @@ Partial Public Class FrmConfiguration
 
                 BackgroundWorker.ReportProgress(100)
 
-                ' Notify the operator if some information could not be retrieved
-                If errMsg.Length > 0 Then
-                    Dim s As New System.Text.StringBuilder
-
-                    s.AppendLine("The following information could not be recovered:" & vbCrLf)
-                    s.AppendLine(errMsg.ToString)
-                    s.AppendLine("You may be able to recover this data by clicking the " &
-                                 """Refresh From Connected Terminal"" button.")
-                    MsgBox(s.ToString)
-                Else
-                    tabrelaysState = True
-                End If
+                If ReportUnrecovered(errMsg) Then tabrelaysState = True
 
             Else
                 TabControl.Invoke(New DelegatePasswordFail(AddressOf PasswordFail))
@@ -139,25 +128,6 @@ Partial Public Class FrmConfiguration
             BackgroundWorker.ReportProgress(100)
         End Try
     End Sub
-
-    ''' <summary>
-    ''' Sends one query and returns the cleaned reply. A reply without "OK" adds the setting's
-    ''' name to errMsg and returns Nothing, so the caller keeps the stored value.
-    ''' </summary>
-    Private Function QueryRelaySetting(cc As ClsComms, command As String, name As String, errMsg As System.Text.StringBuilder) As String
-        Try
-            ReceiveData = cc.SendCommand(command & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-            If ReceiveData.Contains("OK") Then
-                CleanResponse(ReceiveData, False)
-                Return ReceiveData
-            Else
-                Throw New IRISDataReceivedException
-            End If
-        Catch ex As IRISDataReceivedException
-            errMsg.AppendLine(name)
-            Return Nothing
-        End Try
-    End Function
 
     ''' <summary>
     ''' Polls the live relay states (%I200): RelayStatus holds bit i set while relay i is closed.
