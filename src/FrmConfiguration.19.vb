@@ -23,17 +23,7 @@ Partial Public Class FrmConfiguration
             ' Sends one query. A reply with OK is cleaned and handed to store; a reply without OK
             ' adds the setting's name to errMsg and leaves the stored value as it was.
             Dim Query = Sub(register As String, name As String, store As Action(Of String))
-                            Try
-                                ReceiveData = cc.SendCommand("AT" & register & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                                If ReceiveData.Contains("OK") Then
-                                    CleanResponse(ReceiveData, False)
-                                    store(ReceiveData)
-                                Else
-                                    Throw New IRISDataReceivedException
-                                End If
-                            Catch ex As IRISDataReceivedException
-                                errMsg.AppendLine(name)
-                            End Try
+                            If QuerySetting("AT" & register & "?", name, errMsg) IsNot Nothing Then store(ReceiveData)
                             done += 1
                             BackgroundWorker.ReportProgress(100 / total * done)
                         End Sub

@@ -20,34 +20,14 @@ Partial Public Class FrmConfiguration
                 ReceiveData = comms.SendCommand("ATE0V1%I1=0" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
 
                 ' Query Alarm Override
-                Try
-                    ReceiveData = comms.SendCommand("AT%I26?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.AlarmOveride = CBool(ReceiveData)
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("Alarm Override")
-                End Try
+                If QuerySetting("AT%I26?", "Alarm Override", errMsg) IsNot Nothing Then MyDeviceInfo.AlarmOveride = CBool(ReceiveData)
 
                 BackgroundWorker.ReportProgress(100 / total)
 
                 If Features.HasRegularTestAlarm Then
 
                     ' Query Regular Test Alarm Period
-                    Try
-                        ReceiveData = comms.SendCommand("AT%I94?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.RegularTestAlarmPeriod = CInt(ReceiveData)
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("Regular Test Alarm Period")
-                    End Try
+                    If QuerySetting("AT%I94?", "Regular Test Alarm Period", errMsg) IsNot Nothing Then MyDeviceInfo.RegularTestAlarmPeriod = CInt(ReceiveData)
 
                 End If
 
@@ -56,17 +36,7 @@ Partial Public Class FrmConfiguration
                 If Features.IsTouchNG Then
 
                     ' Query Incert 2+/3 Mode
-                    Try
-                        ReceiveData = comms.SendCommand("AT%I93?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.Incert23Mode = CBool(ReceiveData)
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("Incert 2+/3 Mode")
-                    End Try
+                    If QuerySetting("AT%I93?", "Incert 2+/3 Mode", errMsg) IsNot Nothing Then MyDeviceInfo.Incert23Mode = CBool(ReceiveData)
 
                 End If
 
@@ -75,17 +45,7 @@ Partial Public Class FrmConfiguration
                 If Features.SupportsSiaTimestamp Then
 
                     ' Query SIA Time Stamp
-                    Try
-                        ReceiveData = comms.SendCommand("AT%G205?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.AddSiaTimeStamp = CBool(ReceiveData)
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("SIA Time Stamp")
-                    End Try
+                    If QuerySetting("AT%G205?", "SIA Time Stamp", errMsg) IsNot Nothing Then MyDeviceInfo.AddSiaTimeStamp = CBool(ReceiveData)
 
                 End If
 
@@ -97,17 +57,7 @@ Partial Public Class FrmConfiguration
                     If Features.UsesCombinedAlarms = True Then
 
                         ' Query Tamper Alarm Message
-                        Try
-                            ReceiveData = comms.SendCommand("AT%G99?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                            If ReceiveData.Contains("OK") Then
-                                CleanResponse(ReceiveData, False)
-                                MyDeviceInfo.TamperAlarmMessage = ReceiveData
-                            Else
-                                Throw New IRISDataReceivedException
-                            End If
-                        Catch ex As IRISDataReceivedException
-                            errMsg.AppendLine("Tamper Alarm Message")
-                        End Try
+                        If QuerySetting("AT%G99?", "Tamper Alarm Message", errMsg) IsNot Nothing Then MyDeviceInfo.TamperAlarmMessage = ReceiveData
 
                     Else
                         RefreshAlarmChannel("17", "Tamper", MyDeviceInfo.TamperAlarmMessage, MyDeviceInfo.TamperRestoreMessage, MyDeviceInfo.TamperMessageEnabled, errMsg)
@@ -120,17 +70,7 @@ Partial Public Class FrmConfiguration
                     If Features.UsesCombinedAlarms = True Then
 
                         ' Query Power Alarm Message
-                        Try
-                            ReceiveData = comms.SendCommand("AT!M11?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                            If ReceiveData.Contains("OK") Then
-                                CleanResponse(ReceiveData, False)
-                                MyDeviceInfo.PowerAlarmMessage = ReceiveData
-                            Else
-                                Throw New IRISDataReceivedException
-                            End If
-                        Catch ex As IRISDataReceivedException
-                            errMsg.AppendLine("Power Alarm Message")
-                        End Try
+                        If QuerySetting("AT!M11?", "Power Alarm Message", errMsg) IsNot Nothing Then MyDeviceInfo.PowerAlarmMessage = ReceiveData
 
                     Else
                         RefreshAlarmChannel("19", "Power", MyDeviceInfo.PowerAlarmMessage, MyDeviceInfo.PowerRestoreMessage, MyDeviceInfo.PowerMessageEnabled, errMsg)
@@ -143,17 +83,7 @@ Partial Public Class FrmConfiguration
                     If Features.UsesCombinedAlarms = True Then
 
                         ' Query Battery Alarm Message
-                        Try
-                            ReceiveData = comms.SendCommand("AT!M16?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                            If ReceiveData.Contains("OK") Then
-                                CleanResponse(ReceiveData, False)
-                                MyDeviceInfo.BatteryAlarmMessage = ReceiveData
-                            Else
-                                Throw New IRISDataReceivedException
-                            End If
-                        Catch ex As IRISDataReceivedException
-                            errMsg.AppendLine("Battery Alarm Message")
-                        End Try
+                        If QuerySetting("AT!M16?", "Battery Alarm Message", errMsg) IsNot Nothing Then MyDeviceInfo.BatteryAlarmMessage = ReceiveData
 
                     Else
                         RefreshAlarmChannel("20", "Battery", MyDeviceInfo.BatteryAlarmMessage, MyDeviceInfo.BatteryRestoreMessage, MyDeviceInfo.BatteryMessageEnabled, errMsg)
@@ -195,41 +125,11 @@ Partial Public Class FrmConfiguration
     ''' </summary>
     Private Sub RefreshAlarmChannel(channel As String, name As String, ByRef alarmMessage As String, ByRef restoreMessage As String, ByRef messageEnabled As Boolean, errMsg As System.Text.StringBuilder)
 
-        Try
-            ReceiveData = comms.SendCommand("AT^A" & channel & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-            If ReceiveData.Contains("OK") Then
-                CleanResponse(ReceiveData, False)
-                alarmMessage = ReceiveData
-            Else
-                Throw New IRISDataReceivedException
-            End If
-        Catch ex As IRISDataReceivedException
-            errMsg.AppendLine(name & " Alarm Message")
-        End Try
+        If QuerySetting("AT^A" & channel & "?", name & " Alarm Message", errMsg) IsNot Nothing Then alarmMessage = ReceiveData
 
-        Try
-            ReceiveData = comms.SendCommand("AT^B" & channel & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-            If ReceiveData.Contains("OK") Then
-                CleanResponse(ReceiveData, False)
-                restoreMessage = ReceiveData
-            Else
-                Throw New IRISDataReceivedException
-            End If
-        Catch ex As IRISDataReceivedException
-            errMsg.AppendLine(name & " Restore Message")
-        End Try
+        If QuerySetting("AT^B" & channel & "?", name & " Restore Message", errMsg) IsNot Nothing Then restoreMessage = ReceiveData
 
-        Try
-            ReceiveData = comms.SendCommand("AT^E" & channel & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-            If ReceiveData.Contains("OK") Then
-                CleanResponse(ReceiveData, False)
-                messageEnabled = CBool(ReceiveData)
-            Else
-                Throw New IRISDataReceivedException
-            End If
-        Catch ex As IRISDataReceivedException
-            errMsg.AppendLine(name & " Message Enabled")
-        End Try
+        If QuerySetting("AT^E" & channel & "?", name & " Message Enabled", errMsg) IsNot Nothing Then messageEnabled = CBool(ReceiveData)
     End Sub
 
     ''' <summary>

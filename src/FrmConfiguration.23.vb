@@ -26,126 +26,46 @@ Partial Public Class FrmConfiguration
                 ReceiveData = comms.SendCommand("ATE0V1%I1=0" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
 
                 ' Query ARC Main Number
-                Try
-                    ReceiveData = comms.SendCommand("AT%P0?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephoneAlarmsMain = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN ARC Main Number")
-                End Try
+                If QuerySetting("AT%P0?", "PSTN ARC Main Number", errMsg) IsNot Nothing Then MyDeviceInfo.TelephoneAlarmsMain = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / total)
 
                 ' Query ARC Backup Number
-                Try
-                    ReceiveData = comms.SendCommand("AT%P1?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephoneAlarmsBackup = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN ARC Backup Number")
-                End Try
+                If QuerySetting("AT%P1?", "PSTN ARC Backup Number", errMsg) IsNot Nothing Then MyDeviceInfo.TelephoneAlarmsBackup = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / total * 2)
 
                 ' Query Audio
-                Try
-                    ReceiveData = comms.SendCommand("AT%P2?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephoneAudio = CInt(ReceiveData)
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN Audio")
-                End Try
+                If QuerySetting("AT%P2?", "PSTN Audio", errMsg) IsNot Nothing Then MyDeviceInfo.TelephoneAudio = CInt(ReceiveData)
 
                 BackgroundWorker.ReportProgress(100 / total * 3)
 
                 ' Query Tone Detect
-                Try
-                    ReceiveData = comms.SendCommand("AT%P3?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephoneToneDetect = CInt(ReceiveData)
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN Tone Detect")
-                End Try
+                If QuerySetting("AT%P3?", "PSTN Tone Detect", errMsg) IsNot Nothing Then MyDeviceInfo.TelephoneToneDetect = CInt(ReceiveData)
 
                 BackgroundWorker.ReportProgress(100 / total * 4)
 
                 If Features.HasPSTNTestAlarm Then
 
                     ' Query Test Alarm Period
-                    Try
-                        ReceiveData = comms.SendCommand("AT%P4?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.TelephoneTestAlarmPeriod = CInt(ReceiveData)
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("PSTN Test Alarm Period")
-                    End Try
+                    If QuerySetting("AT%P4?", "PSTN Test Alarm Period", errMsg) IsNot Nothing Then MyDeviceInfo.TelephoneTestAlarmPeriod = CInt(ReceiveData)
 
                 End If
 
                 BackgroundWorker.ReportProgress(100 / total * 5)
 
                 ' Query Polling Main Number
-                Try
-                    ReceiveData = comms.SendCommand("AT%P5?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephonePollingMain = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN Polling Main Number")
-                End Try
+                If QuerySetting("AT%P5?", "PSTN Polling Main Number", errMsg) IsNot Nothing Then MyDeviceInfo.TelephonePollingMain = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / total * 6)
 
                 ' Query Polling Backup Number
-                Try
-                    ReceiveData = comms.SendCommand("AT%P6?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephonePollingBackup = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN Polling Backup Number")
-                End Try
+                If QuerySetting("AT%P6?", "PSTN Polling Backup Number", errMsg) IsNot Nothing Then MyDeviceInfo.TelephonePollingBackup = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / total * 7)
 
                 ' Query Poll Period
-                Try
-                    ReceiveData = comms.SendCommand("AT%P7?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.TelephonePollPeriod = CInt(ReceiveData)
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("PSTN Polling Period")
-                End Try
+                If QuerySetting("AT%P7?", "PSTN Polling Period", errMsg) IsNot Nothing Then MyDeviceInfo.TelephonePollPeriod = CInt(ReceiveData)
 
                 BackgroundWorker.ReportProgress(100)
 

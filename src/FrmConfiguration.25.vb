@@ -26,76 +26,26 @@ Partial Public Class FrmConfiguration
                 For i As Integer = 0 To 3
 
                     ' Query Line Fail Number
-                    Try
-                        ReceiveData = cc.SendCommand("AT%I31" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.MessagingLineFailNumber(i) = ReceiveData
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("Line Fail Number " & CStr(i + 1))
-                    End Try
+                    If QuerySetting("AT%I31" & CStr(i + 1) & "?", "Line Fail Number " & CStr(i + 1), errMsg) IsNot Nothing Then MyDeviceInfo.MessagingLineFailNumber(i) = ReceiveData
 
                     ' Query Alarm Call Number
-                    Try
-                        ReceiveData = cc.SendCommand("AT%I32" & CStr(i + 1) & "?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                        If ReceiveData.Contains("OK") Then
-                            CleanResponse(ReceiveData, False)
-                            MyDeviceInfo.MessagingAlarmCallNumber(i) = ReceiveData
-                        Else
-                            Throw New IRISDataReceivedException
-                        End If
-                    Catch ex As IRISDataReceivedException
-                        errMsg.AppendLine("Alarm Call Number " & CStr(i + 1))
-                    End Try
+                    If QuerySetting("AT%I32" & CStr(i + 1) & "?", "Alarm Call Number " & CStr(i + 1), errMsg) IsNot Nothing Then MyDeviceInfo.MessagingAlarmCallNumber(i) = ReceiveData
 
                     BackgroundWorker.ReportProgress(100 / 7 * (i + 1))
                 Next
 
                 ' Query Line Fail Message
-                Try
-                    ReceiveData = cc.SendCommand("AT%I315?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.MessagingLineFail = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("Line Fail Message")
-                End Try
+                If QuerySetting("AT%I315?", "Line Fail Message", errMsg) IsNot Nothing Then MyDeviceInfo.MessagingLineFail = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / 7 * 5)
 
                 ' Query Line Restore Message
-                Try
-                    ReceiveData = cc.SendCommand("AT%I316?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.MessagingLineRestore = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("Line Restore Message")
-                End Try
+                If QuerySetting("AT%I316?", "Line Restore Message", errMsg) IsNot Nothing Then MyDeviceInfo.MessagingLineRestore = ReceiveData
 
                 BackgroundWorker.ReportProgress(100 / 7 * 6)
 
                 ' Query Alarm Call Message
-                Try
-                    ReceiveData = cc.SendCommand("AT%I325?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
-                    If ReceiveData.Contains("OK") Then
-                        CleanResponse(ReceiveData, False)
-                        MyDeviceInfo.MessagingAlarmCall = ReceiveData
-                    Else
-                        Throw New IRISDataReceivedException
-                    End If
-                Catch ex As IRISDataReceivedException
-                    errMsg.AppendLine("Alarm Call Message")
-                End Try
+                If QuerySetting("AT%I325?", "Alarm Call Message", errMsg) IsNot Nothing Then MyDeviceInfo.MessagingAlarmCall = ReceiveData
 
                 BackgroundWorker.ReportProgress(100)
 
