@@ -239,4 +239,15 @@ Public Class ClsDeviceInfo
     Public RelayFollowerInvertRelay(6) As Boolean
     Public MessagingLineFailNumber(3) As String
     Public MessagingAlarmCallNumber(3) As String
+
+    ''' <summary>
+    ''' A copy with arrays of its own, so that changing the copy leaves this one as it is.
+    ''' </summary>
+    Public Function Copy() As ClsDeviceInfo
+        Dim result As ClsDeviceInfo = DirectCast(MemberwiseClone(), ClsDeviceInfo)
+        For Each field As Reflection.FieldInfo In GetType(ClsDeviceInfo).GetFields()
+            If field.FieldType.IsArray Then field.SetValue(result, DirectCast(field.GetValue(Me), Array).Clone())
+        Next
+        Return result
+    End Function
 End Class

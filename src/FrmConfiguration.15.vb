@@ -121,6 +121,8 @@ Partial Public Class FrmConfiguration
     ''' </summary>
     Private Sub UpdateButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonUpdateCommunications.Click, ButtonUpdateDc09TxInterface.Click, ButtonUpdatePanelInterface.Click, ButtonUpdateAlarms.Click, ButtonUpdatePins.Click, ButtonUpdatePSTN.Click, ButtonUpdateRelays.Click, ButtonUpdateMessages.Click
         Try
+            ' Settings that a tab leaves disabled or hidden are written back as the unit holds them.
+            DesiredDeviceInfo = MyDeviceInfo.Copy()
             Select Case TabControl.SelectedTab.Name
                 Case TABNAME_PASSWORD
                 Case TABNAME_SERVICEMODE

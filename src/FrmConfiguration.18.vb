@@ -25,6 +25,9 @@ Partial Public Class FrmConfiguration
 
                     Try
                         .Account = QueryConnectionSetting("AT%i13?")
+                        ' The connection list shows the account in this unit's row.
+                        Dim list As FrmConnection = My.Application.OpenForms("FrmConnection")
+                        list?.Invoke(New Action(Of String, String)(AddressOf list.UpdateUI_AccountName), .Account, MyConnectionInfo.ConnectionName)
                     Catch ex As IRISDataReceivedException
                         errMsg.AppendLine("Account")
                     End Try
@@ -512,19 +515,13 @@ Partial Public Class FrmConfiguration
     End Sub
 
     ''' <summary>
-    ''' Marks the tab changed, unless DisplayConnectionInformation is filling it, copies the ticked
-    ''' paths to DesiredDeviceInfo and enables what the choices enable.
+    ''' Marks the tab changed, unless DisplayConnectionInformation is filling it, and enables what
+    ''' the choices enable.
     ''' </summary>
     Private Sub ConnectionFormChanged(sender As Object, e As EventArgs) Handles CheckBoxEthernetPath.CheckedChanged, CheckBoxGPRSPath.CheckedChanged, CheckBoxPSTNPath.CheckedChanged, CheckBoxWiFiPath.CheckedChanged, RadioButtonDc09.CheckedChanged, RadioButtonIris.CheckedChanged, RadioButtonEth2DHCP.CheckedChanged, RadioButtonEth2Manual.CheckedChanged, TextBoxEth2IP.TextChanged, TextBoxSimPin.TextChanged, TextBoxWifiSSID.TextChanged
         If Not FormLoad Then
             tabcommsState = False
         End If
-
-        ' ValidateConnectionData sums these into Paths
-        DesiredDeviceInfo.EnableEth = CheckBoxEthernetPath.Checked
-        DesiredDeviceInfo.EnableGPRS = CheckBoxGPRSPath.Checked
-        DesiredDeviceInfo.EnablePSTN = CheckBoxPSTNPath.Checked
-        DesiredDeviceInfo.EnableWifi = CheckBoxWiFiPath.Checked
 
         ' The cellular settings are checked and sent only when the cellular path is ticked
         GroupBoxGPRSInformation.Enabled = CheckBoxGPRSPath.Checked

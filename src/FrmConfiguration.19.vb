@@ -84,12 +84,10 @@ Partial Public Class FrmConfiguration
                         ' %I25 is the sum of the enabled paths' weights (Ethernet 1, PSTN 4, GPRS
                         ' 10, WiFi 16), as ValidateConnectionData builds it: only Ethernet's weight
                         ' is odd, and without WiFi the sum stays under 16.
-                        If Features.DisplayNetworkInterfaces Then
-                            Query("%I25", "Alarm Network Paths", Sub(v)
-                                                                     .EnableEth = CInt(v) Mod 2 = 1
-                                                                     .EnableGPRS = CInt(v) Mod 16 >= 10
-                                                                 End Sub)
-                        End If
+                        Query("%I25", "Alarm Network Paths", Sub(v)
+                                                                 .EnableEth = CInt(v) Mod 2 = 1
+                                                                 .EnableGPRS = CInt(v) Mod 16 >= 10
+                                                             End Sub)
 
                     End With
                 End If

@@ -98,7 +98,11 @@ Partial Public Class FrmConfiguration
                 Me.ComboBoxSerial1EspaSiaMode.DataSource = New BindingSource(onOff, Nothing)
                 Me.ComboBoxSerial2EspaSiaMode.DataSource = New BindingSource(onOff, Nothing)
                 Me.ComboBoxEsmiSiaMode.DataSource = New BindingSource(onOff, Nothing)
-                Me.ComboBoxExtraFeatures.DataSource = New BindingSource(onOff, Nothing)
+
+                Dim extra As New Dictionary(Of Integer, String)
+                extra.Add(0, "Disabled")
+                extra.Add(EXTRA_FEATURES_EN54_21, "EN54-21 Fire")
+                Me.ComboBoxExtraFeatures.DataSource = New BindingSource(extra, Nothing)
 
                 ' PanelInterfaceFormChanged enables the Galaxy settings for mode 2 and the ESMI
                 ' settings for mode 12.

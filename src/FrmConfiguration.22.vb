@@ -331,6 +331,7 @@ Partial Public Class FrmConfiguration
             End With
 
             Me.ProgressBarPins.Visible = False
+            Me.ProgressBarPins.Maximum = 100
         End If
     End Sub
 

@@ -231,9 +231,9 @@ Partial Public Class FrmConfiguration
 
     ' Edits raised while DisplayPSTNInformation is on the call stack are the form being filled,
     ' not the user, so they leave the tab marked current. The combos are watched through
-    ' SelectedIndexChanged: under Mono a drop-down list raises no TextChanged when its selection
-    ' changes.
-    Private Sub PSTNFormChanged(sender As Object, e As EventArgs) Handles ComboBoxPSTNAudio.SelectedIndexChanged, ComboBoxPSTNToneDetect.SelectedIndexChanged, TextBoxPSTNPollNumberMain.TextChanged, TextBoxPSTNPollNumberBackup.TextChanged, TextBoxPSTNTestAlarm.TextChanged
+    ' TextChanged and also SelectedIndexChanged: under Mono a drop-down list raises no TextChanged
+    ' when its selection changes.
+    Private Sub PSTNFormChanged(sender As Object, e As EventArgs) Handles ComboBoxPSTNAudio.SelectedIndexChanged, ComboBoxPSTNToneDetect.SelectedIndexChanged, ComboBoxPSTNAudio.TextChanged, ComboBoxPSTNToneDetect.TextChanged, TextBoxPSTNPollNumberMain.TextChanged, TextBoxPSTNPollNumberBackup.TextChanged, TextBoxPSTNTestAlarm.TextChanged
         If Not Environment.StackTrace.Contains("IRISToolbox.FrmConfiguration.DisplayPSTNInformation") Then
             tabpstnState = False
         End If

@@ -154,7 +154,7 @@ Partial Public Class FrmConfiguration
     ''' <summary>
     ''' The inverse of DisplayRelayInformation: copies the form into DesiredDeviceInfo and returns
     ''' False at the first invalid field. Only relays below the unit's count are taken, and in
-    ''' extra-features mode 7 none of relays A and B.
+    ''' extra-features mode 7 none of relays A and B, whose invert bits stay as read.
     ''' </summary>
     Private Function ValidateRelayData() As Boolean
         Try
@@ -208,7 +208,8 @@ Partial Public Class FrmConfiguration
                 If Features.HasRelayInverts Then
                     ' One bit per relay, A in bit 0 (1) through G in bit 6 (64).
                     Dim inverts() As CheckBox = {CheckBoxRelayAInvert, CheckBoxRelayBInvert, CheckBoxRelayCInvert, CheckBoxRelayDInvert, CheckBoxRelayEInvert, CheckBoxRelayFInvert, CheckBoxRelayGInvert}
-                    .RelayInverts = 0
+                    ' In mode 7 the locked relays A and B keep the unit's bits.
+                    .RelayInverts = If(MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21, MyDeviceInfo.RelayInverts And 3, 0)
                     For i As Integer = 0 To Features.number_of_Relays - 1
                         If MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21 And i < 2 Then Continue For
                         If inverts(i).Checked Then .RelayInverts += CInt(2 ^ i)

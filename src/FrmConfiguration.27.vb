@@ -290,7 +290,7 @@ Partial Public Class FrmConfiguration
         ReceiveData = comms.SendCommand("AT%I165?" & vbCrLf, MyConnectionInfo.ConnectionType, True, 200)
         If ReceiveData IsNot Nothing AndAlso ReceiveData.Contains("OK") Then
             CleanResponse(ReceiveData, True)
-            MyDeviceInfo.AlternativeNtpPool = ReceiveData
+            MyDeviceInfo.AlternativeNtpPool = Trim(ReceiveData)
         End If
     End Sub
 

@@ -350,8 +350,7 @@ Partial Public Class FrmConfiguration
                 If Features.DisplayNetworkInterfaces Then
                     ' ValidateConnectionData builds Paths as a sum: Ethernet 1, GPRS 10, PSTN 4,
                     ' WiFi 16. For example, Ethernet plus WiFi gives 17, which is sent as
-                    ' AT%I25=17. The Enable flags it sums are not set from the form in that
-                    ' method.
+                    ' AT%I25=17.
                     ReceiveData = myComms.SendCommand("AT%I25=" & CStr(DesiredDeviceInfo.Paths) & vbCr & vbLf, MyConnectionInfo.ConnectionType, True, 200)
                     If ReceiveData.Contains("OK") Then
                         ProgressBarCommunications.Increment(6)
@@ -455,6 +454,9 @@ Partial Public Class FrmConfiguration
 
                     ' Ethernet 2 configuration parameters
                     If Features.HasEthernet2 Then
+                        ' An address that the form does not give goes back as read, undotted.
+                        validation.ValidateIPConverttoNonDotted(.UnitEth2IP)
+                        validation.ValidateIPConverttoNonDotted(.Eth2ClientIP)
                         ' Without bridge-mode support none of the Ethernet 2 fields are refreshed
                         ' here. The write step still sends %I79, %I80, %A15 and %I76 whenever
                         ' HasEthernet2 is set.
@@ -686,6 +688,10 @@ Partial Public Class FrmConfiguration
                 End If
 
                 'COMMS Paths
+                .EnableEth = CheckBoxEthernetPath.Checked
+                .EnableGPRS = CheckBoxGPRSPath.Checked
+                .EnablePSTN = CheckBoxPSTNPath.Checked
+                .EnableWifi = CheckBoxWiFiPath.Checked
                 .Paths = 0
                 'check if ethernet path enabled and add value if necessary
                 If .EnableEth Then .Paths += 1

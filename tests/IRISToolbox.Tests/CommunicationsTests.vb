@@ -9,9 +9,15 @@ Public Class CommunicationsTests
 
     <Fact>
     Public Sub SettingsAreReadEditedWrittenAndReadBack()
-        Using unit As New UnitHarness
+        Using unit As New UnitHarness("%A15=2")
+            ' The unit's row in the connection list, as ClsServer adds it.
+            Dim list As New FrmConnection
+            list.Show()
+            list.UpdateUI(0, unit.Connection)
             Dim form = OpenCommunications(unit)
             Assert.Equal("1234", form.TextBoxAccountName.Text)
+            Assert.Equal("1234", list.ListViewPorts.Items(0).SubItems(3).Text)
+            list.Close()
             Assert.Equal("192.168.1.200", form.TextBoxIrisArcIP.Text)
             Assert.Equal("192.168.1.10", form.TextBoxEth1IP.Text)
             Assert.False(form.CheckBoxEthernetPath.Checked)
@@ -36,6 +42,10 @@ Public Class CommunicationsTests
             Assert.Equal("10.1.2.3", form.TextBoxIrisArcIP.Text)
             Assert.True(form.CheckBoxEthernetPath.Checked)
             Assert.True(CBool(unit.Field("tabcommsState")))
+            ' Settings the tab leaves disabled or does not show are written back as the unit held them.
+            Assert.False(form.TextBoxEth2ClientIP.Enabled)
+            Assert.Contains("<- AT%I102=""192168002010""", unit.UnitLog)
+            Assert.Equal(2, CType(unit.Field("MyDeviceInfo"), ClsDeviceInfo).Ethernet2EmulationMode)
         End Using
     End Sub
 

@@ -33,6 +33,18 @@ Public Class Dc09Tests
     End Sub
 
     <Fact>
+    Public Sub AnEthernetOnlyModelSetsItsIpReceiver()
+        Using unit As New UnitHarness("I3=Iris Touch 420 NG", "%I25=1")
+            Dim form = unit.Open("TabPageDc09Transmission")
+            Assert.True(form.TextBoxDc09TxIpMainAddress.Enabled)
+            form.TextBoxDc09TxIpMainAddress.Text = "10.9.8.7"
+            form.ButtonUpdateDc09TxInterface.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("AT%i138=""010009008007""", unit.UnitLog)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AKeyOfTheWrongLengthIsRefused()
         Using unit As New UnitHarness("%I25=11")
             Dim form = unit.Open("TabPageDc09Transmission")

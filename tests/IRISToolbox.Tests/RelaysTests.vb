@@ -24,6 +24,22 @@ Public Class RelaysTests
     End Sub
 
     <Fact>
+    Public Sub FireModeIsWrittenBackAndKeepsTheInvertsOfRelaysAAndB()
+        Using unit As New UnitHarness("I3=IRIS-4 440", "%T8=7", "%I202=3")
+            Dim form = unit.Open("TabPagePanelInterface")
+            Assert.Equal(7, CInt(form.ComboBoxExtraFeatures.SelectedValue))
+            form.ButtonUpdatePanelInterface.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("<- AT%T8=7", unit.UnitLog)
+
+            unit.SelectTab("TabPageRelays")
+            form.ButtonUpdateRelays.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("<- AT%I202=3" & Environment.NewLine, unit.UnitLog)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ABadRelayNumberIsRefusedAndNothingIsWritten()
         Using unit As New UnitHarness
             Dim form = unit.Open("TabPageRelays")
