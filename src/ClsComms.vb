@@ -158,13 +158,14 @@ Public Class ClsComms
             'Send the command to encrypt
             Dim Response As String = SendCommand("AT%M15=""" & key & """" & vbCrLf, 2, True, 200)
 
-            If Response.Contains("ACCEPTED") Or Response.Contains("99") Then
+            If Response IsNot Nothing AndAlso (Response.Contains("ACCEPTED") Or Response.Contains("99")) Then
                 isEncrypted = True
             End If
             System.Threading.Thread.Sleep(500)
             Response = SendCommand("AT" & vbCrLf, 2)
 
         End If
+        EnableEncryption = isEncrypted
     End Function
 #End Region
 #Region "Connection methods"
@@ -407,10 +408,12 @@ Public Class ClsComms
             Finally
 
                 Dim f As FrmConfiguration = My.Application.OpenForms.Item(Me.SerialPort.PortName)
-                If f.InvokeRequired Then
-                    f.Invoke(New ShutdownDelegate(AddressOf f.Close))
-                Else
-                    f.Close()
+                If f IsNot Nothing Then
+                    If f.InvokeRequired Then
+                        f.Invoke(New ShutdownDelegate(AddressOf f.Close))
+                    Else
+                        f.Close()
+                    End If
                 End If
 
             End Try
@@ -560,6 +563,7 @@ Public Class ClsComms
         Catch ex As ThreadAbortException
 
         Catch ex As Exception
+            log.ErrorLogging(ex, "")
         End Try
     End Sub
     Private Sub StopStream()
@@ -649,7 +653,11 @@ Public Class ClsComms
             If TCPPort IsNot Nothing Then
                 Dim state = New StateObject(TCPPort)
                 If StreamEnabled Then
-                    TCPPort.BeginReceive(state.buffer, 0, 8192, SocketFlags.None, AddressOf StreamData, state)
+                    Try
+                        TCPPort.BeginReceive(state.buffer, 0, 8192, SocketFlags.None, AddressOf StreamData, state)
+                    Catch ex As Exception
+                        log.ErrorLogging(ex, "")
+                    End Try
                 End If
             End If
 
@@ -662,6 +670,7 @@ Public Class ClsComms
         t.IsBackground = True
         t.Name = ThreadName
         t.Start(bytes)
+        t.Join()
     End Sub
     Private Sub ProcessMessage(ByVal bytes As Byte())
         Dim message As String = ""
@@ -707,7 +716,8 @@ Public Class ClsComms
                 If DisplayBufferFound(buffer, ClsGeneral.ConnectionType.TCP) Then
                     Dim f As FrmConfiguration = My.Application.OpenForms.Item(PortName)
                     f.Invoke(New DelegateReturnData(AddressOf f.ReturnData), buffer)
-                    MMIBuildBuffer.Clear()
+                    Dim frameEnd As Integer = System.Text.Encoding.ASCII.GetString(MMIBuildBuffer.ToArray).IndexOf("MMI->") + "MMI->".Length + If(f.HighRes, 4096, 1024)
+                    MMIBuildBuffer.RemoveRange(0, frameEnd)
 
                     Message = Nothing
                 End If
@@ -773,7 +783,7 @@ Public Class ClsComms
                     'REceive until we find a valid remote MMI buffer
 
                     While DisplayBufferFound(tempbuffer, ClsGeneral.ConnectionType.USB)
-                        f.BeginInvoke(New DelegateReturnData(AddressOf f.ReturnData), tempbuffer)
+                        f.BeginInvoke(New DelegateReturnData(AddressOf f.ReturnData), tempbuffer.Clone())
 
                     End While
 
@@ -1445,7 +1455,7 @@ Public Class ClsComms
                     Case 0
 
                         Select Case ConnectedBy
-                            Case ClsGeneral.ConnectionType.USB
+                            Case ClsGeneral.ConnectionType.USB, ClsGeneral.ConnectionType.Alt_USB
 
                                 If f.SurpessDiagShutdown = False Then SerialPort.Write("AT%I1=0%g8=0" & vbCrLf)
                             Case ClsGeneral.ConnectionType.TCP
@@ -1474,7 +1484,7 @@ Public Class ClsComms
                             CommandMMI.RemoveAt(0)
 
                             Select Case ConnectedBy
-                                Case ClsGeneral.ConnectionType.USB
+                                Case ClsGeneral.ConnectionType.USB, ClsGeneral.ConnectionType.Alt_USB
 
                                     SerialPort.Write(current & vbCrLf)
                                 Case ClsGeneral.ConnectionType.TCP
@@ -1511,7 +1521,7 @@ Public Class ClsComms
                             CommandMMI.RemoveAt(0)
 
                             Select Case ConnectedBy
-                                Case ClsGeneral.ConnectionType.USB
+                                Case ClsGeneral.ConnectionType.USB, ClsGeneral.ConnectionType.Alt_USB
 
                                     SerialPort.Write(current & vbCrLf)
                                 Case ClsGeneral.ConnectionType.TCP
