@@ -203,7 +203,7 @@ Public Class ClsDiallerFeatures
                 ' Branch order matters because String.Contains is case-sensitive and the first
                 ' match wins. A name matching several substrings takes only the first branch,
                 ' so a more specific test must stay above a more general one.
-                If Model.Contains("IRIS-4") And Not Model.Contains("Edge") Then
+                If Model.Contains("IRIS-4") And Not (Model.Contains("Edge") Or Model.Contains("EDGE")) Then
                     strSplit = Model.Split(Convert.ToChar(" "))
                     ' The word index depends on the name format. Splitting on a single space
                     ' makes strSplit(1) the second word. A name with too few words throws
