@@ -16,6 +16,8 @@ Public Class ClsServer
     Private _listener As Socket
     Private _thread As Thread
     Private _client As Socket
+    ' Set once the listening thread has taken _client, so the callback may store the next one.
+    Private _clientTaken As New AutoResetEvent(True)
     ''' <summary>
     ''' The accept callback sets this event and the listening thread waits on it. It is Shared, so
     ''' every instance uses the same event.
@@ -61,8 +63,10 @@ Public Class ClsServer
             While True
                 'Wait for a connection
 
-                tcpClientConnected.Reset()
                 tcpClientConnected.WaitOne()
+                tcpClientConnected.Reset()
+                Dim client As Socket = _client
+                _clientTaken.Set()
 
                 'Connect with the new client
 
@@ -70,9 +74,9 @@ Public Class ClsServer
                 c2.Comm = New ClsComms
                 ' _client is written by the callback thread and read here once the event is
                 ' signalled.
-                c2.Comm.TCPPort = _client
-                c2.Comm.PortName = _client.RemoteEndPoint.ToString
-                c2.ConnectionName = _client.RemoteEndPoint.ToString
+                c2.Comm.TCPPort = client
+                c2.Comm.PortName = client.RemoteEndPoint.ToString
+                c2.ConnectionName = client.RemoteEndPoint.ToString
                 c2.ConnectionType = ClsGeneral.ConnectionType.TCP
                 'Encrypt connection
 
@@ -105,6 +109,7 @@ Public Class ClsServer
             ' Once the listener is closed, EndAccept throws ObjectDisposedException, which is
             ' handled below.
             Dim newClient As Socket = listener.EndAccept(ar)
+            _clientTaken.WaitOne()
             _client = newClient
 
             'Continue listening for clients.
@@ -137,6 +142,7 @@ Public Class ClsServer
 
             ' If FrmConnection is not open, frm is Nothing and the exception is logged.
             Dim frm As FrmConnection = DirectCast(My.Application.OpenForms("FrmConnection"), FrmConnection)
+            If frm Is Nothing Then Connection.Comm.TCPPort.Close()
             ' Invoke runs UpdateUI on the form's UI thread and blocks this thread until it
             ' returns.
             frm.Invoke(New UpdateDelegate(AddressOf frm.UpdateUI), args)
@@ -147,6 +153,8 @@ Public Class ClsServer
 
 #Region "IDisposable Support"
     Public Sub Dispose() Implements IDisposable.Dispose
+        If _listener IsNot Nothing Then _listener.Close()
+        If _thread IsNot Nothing Then _thread.Abort()
         Finalize()
         GC.SuppressFinalize(Me)
     End Sub
