@@ -67,6 +67,7 @@ Public Class ClsValidation
                     IPSegment = Mid(IP, 1, Period)
                     IPSegment = IPSegment.Trim("."c)
 
+                    If Not Regex.IsMatch(IPSegment, "^[0-9]{1,3}$", RegexOptions.ECMAScript) Then Return False
                     If (Val(IPSegment) > 255) Or (Val(IPSegment) < 0) Then Return False
 
                     Try
@@ -88,9 +89,9 @@ Public Class ClsValidation
 
             End If
         Catch ex As InvalidCastException
-
+            Return False
         Catch ex As Exception
-
+            Return False
         End Try
 
         ' Cuts off the trailing dot added above, leaving 15 characters.
