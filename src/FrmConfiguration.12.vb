@@ -165,8 +165,10 @@ Partial Public Class FrmConfiguration
                 dataSource.Add(0, "None")
                 ' Keys stay tied to the relay letter, not its position: with three relays in mode
                 ' 7 the list is None (0) and Relay C (3).
-                If Features.number_of_Relays >= 2 AndAlso MyDeviceInfo.ExtraFeatures <> 7 Then
+                If Features.number_of_Relays >= 1 AndAlso MyDeviceInfo.ExtraFeatures <> 7 Then
                     dataSource.Add(1, "Relay A")
+                End If
+                If Features.number_of_Relays >= 2 AndAlso MyDeviceInfo.ExtraFeatures <> 7 Then
                     dataSource.Add(2, "Relay B")
                 End If
                 If Features.number_of_Relays >= 3 Then
@@ -214,7 +216,7 @@ Partial Public Class FrmConfiguration
 
                 If MyDeviceInfo.ExtraFeatures <> 7 Then
                     cbxFireAck.SelectedValue = 0
-                    lblFireAck.Text = lblFireAck.Text & Environment.NewLine & "(Not Available)"
+                    lblFireAck.Text = lblFireAck.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                     lblFireAck.Enabled = False
                 Else
                     cbxFireAck.SelectedValue = 1
@@ -229,55 +231,61 @@ Partial Public Class FrmConfiguration
                 If Features.WiFi Then
                     cbxWifiFault.Enabled = True
                     lblWifiFault.Enabled = True
+                    lblWifiFault.Text = lblWifiFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxWifiFault.Enabled = False
                     lblWifiFault.Enabled = False
-                    lblWifiFault.Text = lblWifiFault.Text & Environment.NewLine & "(Not Available)"
+                    lblWifiFault.Text = lblWifiFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 If Features.GPRS Then
                     cbxUMTSFault.Enabled = True
                     lblUMTSFault.Enabled = True
+                    lblUMTSFault.Text = lblUMTSFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxUMTSFault.Enabled = False
                     lblUMTSFault.Enabled = False
-                    lblUMTSFault.Text = lblUMTSFault.Text & Environment.NewLine & "(Not Available)"
+                    lblUMTSFault.Text = lblUMTSFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 If Features.Ethernet Then
                     cbxEthFault.Enabled = True
                     lblEthFault.Enabled = True
+                    lblEthFault.Text = lblEthFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxEthFault.Enabled = False
                     lblEthFault.Enabled = False
-                    lblEthFault.Text = lblEthFault.Text & Environment.NewLine & "(Not Available)"
+                    lblEthFault.Text = lblEthFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 If Features.PSTN Then
                     cbxPSTNFault.Enabled = True
                     lblPSTNFault.Enabled = True
+                    lblPSTNFault.Text = lblPSTNFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxPSTNFault.Enabled = False
                     lblPSTNFault.Enabled = False
-                    lblPSTNFault.Text = lblPSTNFault.Text & Environment.NewLine & "(Not Available)"
+                    lblPSTNFault.Text = lblPSTNFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 If Features.HasGeneralFaultRelay Then
                     cbxGeneralFault.Enabled = True
                     lblGeneralFault.Enabled = True
+                    lblGeneralFault.Text = lblGeneralFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxGeneralFault.Enabled = False
                     lblGeneralFault.Enabled = False
-                    lblGeneralFault.Text = lblGeneralFault.Text & Environment.NewLine & "(Not Available)"
+                    lblGeneralFault.Text = lblGeneralFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 If Features.HasFTCFaultRelay Then
                     cbxFTCFault.Enabled = True
                     lblFTCFault.Enabled = True
+                    lblFTCFault.Text = lblFTCFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
                 Else
                     cbxFTCFault.Enabled = False
                     lblFTCFault.Enabled = False
-                    lblFTCFault.Text = lblFTCFault.Text & Environment.NewLine & "(Not Available)"
+                    lblFTCFault.Text = lblFTCFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                 End If
 
                 ' Each stored value must be one of the keys bound above; a relay excluded by the
@@ -409,32 +417,32 @@ Partial Public Class FrmConfiguration
                         CheckBoxRelayBInvert.Enabled = False
                     End If
                 Else
-                    CheckBoxRelayBInvert.Text &= " (N/A)"
+                    CheckBoxRelayBInvert.Text = CheckBoxRelayBInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 If Features.number_of_Relays >= 3 Then
                     CheckBoxRelayCInvert.Enabled = True
                 Else
-                    CheckBoxRelayCInvert.Text &= " (N/A)"
+                    CheckBoxRelayCInvert.Text = CheckBoxRelayCInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 If Features.number_of_Relays >= 4 Then
                     CheckBoxRelayDInvert.Enabled = True
                 Else
-                    CheckBoxRelayDInvert.Text &= " (N/A)"
+                    CheckBoxRelayDInvert.Text = CheckBoxRelayDInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 If Features.number_of_Relays >= 5 Then
                     CheckBoxRelayEInvert.Enabled = True
                 Else
-                    CheckBoxRelayEInvert.Text &= " (N/A)"
+                    CheckBoxRelayEInvert.Text = CheckBoxRelayEInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 If Features.number_of_Relays >= 6 Then
                     CheckBoxRelayFInvert.Enabled = True
                 Else
-                    CheckBoxRelayFInvert.Text &= " (N/A)"
+                    CheckBoxRelayFInvert.Text = CheckBoxRelayFInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 If Features.number_of_Relays >= 7 Then
                     CheckBoxRelayGInvert.Enabled = True
                 Else
-                    CheckBoxRelayGInvert.Text &= " (N/A)"
+                    CheckBoxRelayGInvert.Text = CheckBoxRelayGInvert.Text.Replace(" (N/A)", "") & " (N/A)"
                 End If
                 ' RelayInverts holds one bit per relay, A in bit 0 (1) through G in bit 6 (64).
                 ' For example RelayInverts = 5 ticks A and C.
