@@ -16,17 +16,17 @@ Partial Public Class FrmConfiguration
     ''' that itself holds a colon keeps only its first part.
     ''' </summary>
     Private Sub ImportLoad()
-		Dim FS As FileStream 'File stream
-		Dim SR As StreamReader 'File stream reader
+		Dim FS As FileStream = Nothing 'File stream
+		Dim SR As StreamReader = Nothing 'File stream reader
 		Dim DI As New ClsDeviceInfo
 		Dim splitString() As String
 		Dim splitString2() As String
 		Dim File As String = ""
 		Dim StringtoConvert As String
 		Try
-			' Write access is requested, so a read-only file cannot be opened and the import ends
-			' in the Catch. FileShare.ReadWrite lets other programs keep the file open meanwhile.
-			FS = New FileStream(OpenFileDialog.FileName, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+			' Only read access is requested, so a read-only file can still be imported.
+			' FileShare.ReadWrite lets other programs keep the file open meanwhile.
+			FS = New FileStream(OpenFileDialog.FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 			SR = New StreamReader(FS)
 			Do While SR.EndOfStream = False
 				Dim i As Integer
@@ -203,14 +203,14 @@ Partial Public Class FrmConfiguration
 						DI.EnableEth = True
 					ElseIf File.Contains("Ethernet Path: Disabled") Then
 						DI.EnableEth = False
-					ElseIf File.Contains("IP type: DHCP") Then
+					ElseIf File.Contains("IP type: DHCP") And Not File.Contains("WiFi IP type:") Then
 						DI.EthernetDHCP = True
-					ElseIf File.Contains("IP type: Manual") Then
+					ElseIf File.Contains("IP type: Manual") And Not File.Contains("WiFi IP type:") Then
 						DI.EthernetDHCP = False
 					ElseIf (File.Contains("Unit IP Address:") And (Not DI.EthernetDHCP)) Then
 						splitString = File.Split(New Char() {":"c})
 						DI.UnitIP = Trim(splitString(1))
-					ElseIf (File.Contains("Subnet Mask:") And (Not DI.EthernetDHCP)) Then
+					ElseIf (File.Contains("Subnet Mask:") And Not File.Contains("WiFi Subnet Mask:") And (Not DI.EthernetDHCP)) Then
 						splitString = File.Split(New Char() {":"c})
 						DI.SubnetMask = Trim(splitString(1))
 					ElseIf (File.Contains("Gateway IP Address:") And (Not DI.EthernetDHCP)) Then
@@ -1093,8 +1093,11 @@ Partial Public Class FrmConfiguration
 			UpdateMessagingData()
 		Catch ex As Exception
 			' Any failure, from opening the file to refreshing a page, is logged with empty
-			' context text and not shown to the user.
+			' context text and shown to the user.
+			If SR IsNot Nothing Then SR.Dispose()
+			If FS IsNot Nothing Then FS.Dispose()
 			log.ErrorLogging(ex, "")
+			MsgBox("Import failed: " & ex.Message)
 		End Try
 	End Sub
 
