@@ -20,6 +20,8 @@ Partial Public Class FrmConfiguration
                             MsgBox("New Password not accepted!")
                             TextBoxNewPassword.Text = ""
                             TextBoxConfirmPassword.Text = ""
+                        Else
+                            MsgBox("The unit was unable to confirm the new password, please try again!")
                         End If
                     Else
                         MsgBox("New Password does not match the confirmation password!")
@@ -45,6 +47,14 @@ Partial Public Class FrmConfiguration
     Private Sub ButtonDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault.Click
         Try
             If MsgBox("All settings will be lost!  Are you sure you wish to proceed?", MsgBoxStyle.OkCancel, "Default Unit?") = MsgBoxResult.Ok Then
+                'default
+                If ((MyConnectionInfo.ConnectionType = ClsGeneral.ConnectionType.Serial) Or Not Features.IsTouchNG) Then
+                    ReceiveData = comms.SendCommand("AT&F9" + vbCr + vbLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
+                Else
+                    ReceiveData = comms.SendCommand("AT&F10" + vbCr + vbLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
+                End If
+
+                If ReceiveData.Contains("OK") Then
                 With MyDeviceInfo
                     'default the variables back to their original values
                     .UnitIP = ""
@@ -87,14 +97,6 @@ Partial Public Class FrmConfiguration
                     .PasswordCurrent = "factory default"
                 End With
 
-                'default
-                If ((MyConnectionInfo.ConnectionType = ClsGeneral.ConnectionType.Serial) Or Not Features.IsTouchNG) Then
-                    ReceiveData = comms.SendCommand("AT&F9" + vbCr + vbLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
-                Else
-                    ReceiveData = comms.SendCommand("AT&F10" + vbCr + vbLf, CShort(MyConnectionInfo.ConnectionType), True, 200)
-                End If
-
-                If ReceiveData.Contains("OK") Then
                     MsgBox("Default successful, configuration window will close.")
                     Me.Close()
                 Else
@@ -161,7 +163,9 @@ Partial Public Class FrmConfiguration
     Private Sub ButtonImportLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonImportLoad.Click
         Try
             OpenFileDialog.FileName = ""
-            OpenFileDialog.ShowDialog()
+            If OpenFileDialog.ShowDialog() <> DialogResult.OK Then
+                Return
+            End If
             TextBoxImportLocation.Text = OpenFileDialog.FileName
             ImportLoad()
             SaveFileDialog.Dispose()
