@@ -40,7 +40,7 @@ Partial Public Class FrmConfiguration
 
                         RefreshConnectionData()
                         RefreshConnectionStatus()
-                        ButtonRefreshCommunications.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshCommunications.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -51,7 +51,7 @@ Partial Public Class FrmConfiguration
                     If e.Argument(1) = DataRequestedEnum.All Then
 
                         RefreshDc09TxData()
-                        ButtonRefreshDc09TxInterface.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshDc09TxInterface.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -63,7 +63,7 @@ Partial Public Class FrmConfiguration
 
                         RefreshPanelInterfaceData()
                         RefreshPanelInterfaceStatus()
-                        ButtonRefreshPanelInterface.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshPanelInterface.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -78,7 +78,7 @@ Partial Public Class FrmConfiguration
 
                         RefreshAlarmData()
                         RefreshAlarmStatus()
-                        ButtonRefreshAlarms.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshAlarms.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -92,7 +92,7 @@ Partial Public Class FrmConfiguration
 
                         RefreshPinData()
                         RefreshPinStatus()
-                        ButtonRefreshPins.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshPins.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -105,7 +105,7 @@ Partial Public Class FrmConfiguration
                     If e.Argument(1) = DataRequestedEnum.All Then
 
                         RefreshPSTNData()
-                        ButtonRefreshPSTN.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshPSTN.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -119,7 +119,7 @@ Partial Public Class FrmConfiguration
 
                         RefreshRelayData()
                         RefreshRelayStatus()
-                        ButtonRefreshRelays.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshRelays.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -132,7 +132,7 @@ Partial Public Class FrmConfiguration
                     If e.Argument(1) = DataRequestedEnum.All Then
 
                         RefreshMessagingData()
-                        ButtonRefreshMessages.Select()
+                        Me.Invoke(New MethodInvoker(Sub() ButtonRefreshMessages.Select()))
 
                     ElseIf e.Argument(1) = DataRequestedEnum.Status Then
 
@@ -532,10 +532,11 @@ Partial Public Class FrmConfiguration
 
             ' This draws onto the same Image object the picture box shows, so the border is also
             ' added to the on-screen image.
-            Dim gr As Graphics = Graphics.FromImage(TouchScreenCapture)
+            Using gr As Graphics = Graphics.FromImage(TouchScreenCapture)
             ' DrawRectangle extends one pixel past its width and height. Subtracting 1 keeps the
             ' border inside the image: for 256 x 128 the border runs from 0,0 to 255,127.
             gr.DrawRectangle(Pens.Black, 0, 0, TouchScreenCapture.Width - 1, TouchScreenCapture.Height - 1)
+            End Using
 
 
             ' The file name is the dialler identification, then ddMMyyyy_HHmmss, then "Capture"
