@@ -114,8 +114,6 @@ Partial Public Class FrmConfiguration
 
                 End If
 
-                Port = New System.Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
-
                 Port = comms.TCPPort
 
             End If
@@ -212,8 +210,10 @@ Partial Public Class FrmConfiguration
                             ' character. For example "IRIS X v2.10;" gives "v2.10", and the
                             ' Replace below then gives "2.10".
                             Dim firstIndex As Int16 = ReceiveData.IndexOf("v")
-                            Dim count As Int16 = ReceiveData.Length - 1 - firstIndex
-                            ReceiveData = ReceiveData.Substring(firstIndex, count)
+                            If firstIndex >= 0 Then
+                                Dim count As Int16 = ReceiveData.Length - 1 - firstIndex
+                                ReceiveData = ReceiveData.Substring(firstIndex, count)
+                            End If
                         End If
                         ' Replace strips every "v" in the reply, not only the leading one.
                         MyDeviceInfo.FirmwareVersion = ReceiveData.Replace("v", "")
