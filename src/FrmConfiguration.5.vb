@@ -400,6 +400,8 @@ Partial Public Class FrmConfiguration
 
         Catch ex As Exception
             log.ErrorLogging(ex, "")
+            ProgressBarPanelInterface.Visible = False
+            TabControl.Enabled = True
         End Try
     End Sub
 
