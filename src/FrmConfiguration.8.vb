@@ -372,6 +372,9 @@ Partial Public Class FrmConfiguration
             myComms = Nothing
         Catch ex As Exception
             log.ErrorLogging(ex, "")
+            ProgressBarCommunications.Visible = False
+            TabControl.Enabled = True
+            MsgBox("Writing to the device did not complete.")
         End Try
 
     End Sub
@@ -495,8 +498,8 @@ Partial Public Class FrmConfiguration
                                 .Eth2IPMode = 2
                                 ' With routed mode, the combo value is stored as the remote access
                                 ' mode. Without it, choosing the cellular bridge clears both
-                                ' Ethernet 2 addresses and leaves Ethernet2RemoteAccess unchanged.
-                                ' Any other choice forces the cellular bridge.
+                                ' Ethernet 2 addresses and sets the cellular bridge.
+                                ' Any other choice also forces the cellular bridge.
                                 If Features.HasEthernet2CellularRoutedMode Then
                                     ' Enabled on the general form
                                     .Ethernet2RemoteAccess = ComboBoxEth2Mode.SelectedValue
@@ -504,6 +507,7 @@ Partial Public Class FrmConfiguration
                                     ' Cellular device with only basic routed mode available
                                     .Eth2ClientIP = ""
                                     .UnitEth2IP = ""
+                                    .Ethernet2RemoteAccess = ClsDiallerFeatures.ETH2_REMOTE_ACCESS_CELLULAR_BRIDGE
                                 Else
                                     ' Cellular device with a routed mode available
                                     .Ethernet2RemoteAccess = ClsDiallerFeatures.ETH2_REMOTE_ACCESS_CELLULAR_BRIDGE
@@ -556,9 +560,17 @@ Partial Public Class FrmConfiguration
 
                     ' SSID
                     .WifiSSID = RTrim(TextBoxWifiSSID.Text)
+                    If .WifiSSID.Contains("""") Then
+                        TextBoxWifiSSID.Text = ("Invalid SSID")
+                        Return False
+                    End If
 
                     ' Shared key
                     .WifiKey = RTrim(TextBoxWiFiKey.Text)
+                    If .WifiKey.Contains("""") Then
+                        TextBoxWiFiKey.Text = ("Invalid key")
+                        Return False
+                    End If
 
                 End If
 
@@ -621,14 +633,14 @@ Partial Public Class FrmConfiguration
                 'Validate incoming UDL port
                 Dim udlPort As Integer = TextBoxIncomingIPUdlPort.Text
                 ' Assigning Text to an Integer converts it implicitly. Non-numeric text throws and
-                ' ends in the Catch, which returns False. Only the upper bound is checked here. A
-                ' port above 65535 shows a message but does not stop validation, and
-                ' IncomingUDLPort keeps its previous value.
-                If (udlPort <= 65535) Then
+                ' ends in the Catch, which returns False. A port outside 1 to 65535 shows a
+                ' message and stops validation, and IncomingUDLPort keeps its previous value.
+                If (udlPort >= 1 AndAlso udlPort <= 65535) Then
                     ' Valid number
                     .IncomingUDLPort = udlPort
                 Else
-                    MsgBox("Invalid data detected. Port must be less than 65536.")
+                    MsgBox("Invalid data detected. Port must be between 1 and 65535.")
+                    Return False
                 End If
 
                 ' Update incoming IP addresses
@@ -703,8 +715,7 @@ Partial Public Class FrmConfiguration
                 If .EnableWifi Then .Paths += 16
 
             End With
-            ' True here means every field checked above passed. An out-of-range port still reaches
-            ' this line.
+            ' True here means every field checked above passed.
             Return True
         Catch ex As Exception
             log.ErrorLogging(ex, "")
