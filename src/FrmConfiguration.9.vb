@@ -202,7 +202,10 @@ Partial Public Class FrmConfiguration
                 TabControl.Enabled = True
             End If
         Catch ex As Exception
-
+            log.ErrorLogging(ex, "")
+            ProgressBarDc09TxInterface.Visible = False
+            TabControl.Enabled = True
+            MsgBox("Writing the DC-09 transmitter settings to the device failed.")
         End Try
     End Sub
 
