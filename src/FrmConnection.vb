@@ -120,6 +120,8 @@ Public Class FrmConnection
                     End If
                 Catch ex As Exception
                     log.ErrorLogging(ex, "")
+                Finally
+                    lvo.Dispose()
                 End Try
             Next
 
@@ -140,6 +142,8 @@ Public Class FrmConnection
                             End If
                         Catch ex As Exception
                             log.ErrorLogging(ex, "")
+                        Finally
+                            lvo.Dispose()
                         End Try
                     Next
                     If valid Then
@@ -150,6 +154,8 @@ Public Class FrmConnection
                     log.ErrorLogging(ex, "")
                 End Try
             Next
+            lvoColl.Dispose()
+            OSearch.Dispose()
 
             Catch ex As NotImplementedException
             End Try
@@ -162,7 +168,7 @@ Public Class FrmConnection
                         For Each eachItem As ListViewItem In ListViewPorts.Items
                             ' This is a substring test, so a USB row named "... (COM5)" already
                             ' covers COM5 and no Serial duplicate is added.
-                            If eachItem.Text.Contains(sPort) Then
+                            If eachItem.Text = sPort OrElse eachItem.Text.Contains("(" & sPort & ")") Then
                                 item = eachItem
                                 Exit For
                             End If
@@ -202,7 +208,7 @@ Public Class FrmConnection
                                 Exit For
                             End If
                         Next
-                        If valid Then
+                        If valid AndAlso lvi2.SubItems(1).Text = "Serial" Then
                             ListViewPorts.Items(lvi2.Index).Remove()
                             Exit For
                         End If
@@ -319,6 +325,7 @@ Public Class FrmConnection
 
                     Dim index As Integer
                     Threading.Monitor.Enter(Connections)
+                    Try
                     ' BinarySearch needs the list sorted first. A negative index means no match.
                     Connections.Sort()
                     index = Connections.BinarySearch(lvi.Text)
@@ -332,7 +339,9 @@ Public Class FrmConnection
                     Else
                         MsgBox("Could not connnect")
                     End If
-                    Threading.Monitor.Exit(Connections)
+                    Finally
+                        Threading.Monitor.Exit(Connections)
+                    End Try
 
                 End If
             Else
@@ -391,8 +400,8 @@ Public Class FrmConnection
 
     ''' <summary>
     ''' Add_Remove selects the action. 0 adds an IP row and its connection. 1 removes the row whose
-    ''' text contains the name, and the connection. 2 marks matching rows Connected. Other values do
-    ''' nothing.
+    ''' text is the name or holds it in parentheses, and the connection. 2 marks such rows
+    ''' Connected. Other values do nothing.
     ''' </summary>
     Public Sub UpdateUI(Add_Remove As Integer, connection As ClsConnectionInfo)
         Try
@@ -419,7 +428,7 @@ Public Class FrmConnection
                 Dim lvs As New ListViewItem.ListViewSubItem
                 ' If several rows match, the last one is removed.
                 For Each item As ListViewItem In ListViewPorts.Items
-                    If item.Text.Contains(connection.ConnectionName) Then
+                    If item.Text = connection.ConnectionName OrElse item.Text.Contains("(" & connection.ConnectionName & ")") Then
                         lvi = item
                     End If
                 Next
@@ -441,7 +450,7 @@ Public Class FrmConnection
                 Dim lvs As New ListViewItem.ListViewSubItem
                 Dim lvs2 As New ListViewItem.ListViewSubItem
                 For Each item As ListViewItem In ListViewPorts.Items
-                    If item.Text.Contains(connection.ConnectionName) Then
+                    If item.Text = connection.ConnectionName OrElse item.Text.Contains("(" & connection.ConnectionName & ")") Then
                         item.SubItems(2).Text = "Connected"
                     End If
                 Next
@@ -454,7 +463,7 @@ Public Class FrmConnection
     Public Sub UpdateUI_AccountName(name As String, ConnectionName As String)
         Try
             For Each Item As ListViewItem In ListViewPorts.Items
-                If Item.Text.Contains(ConnectionName) Then
+                If Item.Text = ConnectionName OrElse Item.Text.Contains("(" & ConnectionName & ")") Then
                     Dim Account_Name As New ListViewItem.ListViewSubItem
                     Account_Name.Text = name
                     ' This appends a subitem, so it lands in the Account Name column only when the
