@@ -22,7 +22,7 @@ Partial Public Class FrmConfiguration
             ' Extra-features value 7 reserves relays A and B: their SMS fields, fault-list
             ' entries, invert boxes and follower rows are all locked below, and the general fault
             ' and fire acknowledgement lists are fixed to A and B.
-            If MyDeviceInfo.ExtraFeatures = 7 Then
+            If MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21 Then
                 lblRelaysFireMode.Visible = True
             Else
                 lblRelaysFireMode.Visible = False
@@ -66,7 +66,7 @@ Partial Public Class FrmConfiguration
 
                             ' In mode 7 the first two rows are disabled without loading their
                             ' text, so they keep whatever they showed before.
-                            If MyDeviceInfo.ExtraFeatures = 7 And i < 2 Then
+                            If MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21 And i < 2 Then
                                 ControlToUpdate.Enabled = False
                             Else
                                 ' Stored SMS values are read for all seven indices, including
@@ -85,7 +85,7 @@ Partial Public Class FrmConfiguration
                             ControlToUpdate = CType(cntrl(0), TextBox)
 
 
-                            If MyDeviceInfo.ExtraFeatures = 7 And i < 2 Then
+                            If MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21 And i < 2 Then
                                 ControlToUpdate.Enabled = False
                             Else
                                 ControlToUpdate.Text = MyDeviceInfo.RelayActivation(i)
@@ -99,7 +99,7 @@ Partial Public Class FrmConfiguration
                         If cntrl.Length > 0 Then
                             ControlToUpdate = CType(cntrl(0), TextBox)
 
-                            If MyDeviceInfo.ExtraFeatures = 7 And i < 2 Then
+                            If MyDeviceInfo.ExtraFeatures = EXTRA_FEATURES_EN54_21 And i < 2 Then
                                 ControlToUpdate.Enabled = False
                             Else
                                 ControlToUpdate.Text = MyDeviceInfo.RelayDeactivation(i)
@@ -165,10 +165,10 @@ Partial Public Class FrmConfiguration
                 dataSource.Add(0, "None")
                 ' Keys stay tied to the relay letter, not its position: with three relays in mode
                 ' 7 the list is None (0) and Relay C (3).
-                If Features.number_of_Relays >= 1 AndAlso MyDeviceInfo.ExtraFeatures <> 7 Then
+                If Features.number_of_Relays >= 1 AndAlso MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     dataSource.Add(1, "Relay A")
                 End If
-                If Features.number_of_Relays >= 2 AndAlso MyDeviceInfo.ExtraFeatures <> 7 Then
+                If Features.number_of_Relays >= 2 AndAlso MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     dataSource.Add(2, "Relay B")
                 End If
                 If Features.number_of_Relays >= 3 Then
@@ -194,7 +194,7 @@ Partial Public Class FrmConfiguration
                 cbxPollFault.DataSource = New BindingSource(dataSource, Nothing)
                 cbxFTCFault.DataSource = New BindingSource(dataSource, Nothing)
                 ' general fault
-                If MyDeviceInfo.ExtraFeatures <> 7 Then
+                If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     cbxGeneralFault.DataSource = New BindingSource(dataSource, Nothing)
                 Else
                     ' In mode 7 the only general-fault entry is "Relay A" under key 0, the key
@@ -214,7 +214,7 @@ Partial Public Class FrmConfiguration
                 dataSource.Add(1, "Relay B")
                 cbxFireAck.DataSource = New BindingSource(dataSource, Nothing)
 
-                If MyDeviceInfo.ExtraFeatures <> 7 Then
+                If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     cbxFireAck.SelectedValue = 0
                     lblFireAck.Text = lblFireAck.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
                     lblFireAck.Enabled = False
@@ -298,7 +298,7 @@ Partial Public Class FrmConfiguration
 
                 cbxWifiFault.SelectedValue = MyDeviceInfo.WifiFaultRelay
                 cbxFTCFault.SelectedValue = MyDeviceInfo.FTCFaultRelay
-                If MyDeviceInfo.ExtraFeatures <> 7 Then
+                If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     cbxGeneralFault.SelectedValue = MyDeviceInfo.GeneralFaultRelay
                 Else
                     cbxGeneralFault.Enabled = False
@@ -404,14 +404,14 @@ Partial Public Class FrmConfiguration
                 CheckBoxRelayDInvert.Enabled = False
                 CheckBoxRelayCInvert.Enabled = False
                 CheckBoxRelayBInvert.Enabled = False
-                If MyDeviceInfo.ExtraFeatures <> 7 Then
+                If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     CheckBoxRelayAInvert.Enabled = True
                 Else
                     CheckBoxRelayAInvert.Enabled = False
                 End If
 
                 If Features.number_of_Relays >= 2 Then
-                    If MyDeviceInfo.ExtraFeatures <> 7 Then
+                    If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                         CheckBoxRelayBInvert.Enabled = True
                     Else
                         CheckBoxRelayBInvert.Enabled = False
@@ -491,7 +491,7 @@ Partial Public Class FrmConfiguration
                     ' mode 7, is not relay A or B. Unlike the SMS loop, the Find results here are
                     ' indexed without a length check, so all seven rows of follower controls must
                     ' exist; a missing one throws and the catch ends the whole display.
-                    If (MyDeviceInfo.ExtraFeatures <> 7 Or i >= 2) And i < Features.number_of_Relays Then
+                    If (MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Or i >= 2) And i < Features.number_of_Relays Then
                         cntrl = GroupBoxRelayFollowers.Controls.Find("LabelRelayFollowerRelay" & CStr(i + 1), False)
                         labelToUpdate = CType(cntrl(0), Label)
                         labelToUpdate.Text = labelToUpdate.Text.Replace(" (Not available)", "")
