@@ -50,6 +50,19 @@ Public Class CommunicationsTests
     End Sub
 
     <Fact>
+    Public Sub CellularBridgeIsWrittenAsTheEthernet2RemoteAccess()
+        ' Firmware with the cellular bridge but not the routed mode.
+        Using unit As New UnitHarness("I8=IRIS Touch NG v4.10.0")
+            Dim form = OpenCommunications(unit)
+            form.ComboBoxEth2Mode.SelectedValue = ClsDiallerFeatures.ETH2_REMOTE_ACCESS_CELLULAR_BRIDGE
+            form.ButtonUpdateCommunications.PerformClick()
+            unit.WaitIdle()
+            Assert.Contains("<- AT%I80=2" & Environment.NewLine, unit.UnitLog)
+            Assert.Contains("<- AT%I76=5" & Environment.NewLine, unit.UnitLog)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnInvalidAddressIsRefusedAndNothingIsWritten()
         Using unit As New UnitHarness
             Dim form = OpenCommunications(unit)

@@ -33,4 +33,42 @@ Public Class StartupTests
             Assert.Contains("<- AT%I98=" & ClsDiallerFeatures.SERVICE_MODE_IRIS_ESIM, unit.UnitLog)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub UntickingTcpFreesTheListeningPort()
+        Dim list As New FrmConnection
+        list.Show()
+        list.CheckBoxTCPPorts.Checked = True
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        While PortIsFree() AndAlso Date.Now < deadline
+            Threading.Thread.Sleep(100)
+        End While
+        Assert.False(PortIsFree())
+        list.CheckBoxTCPPorts.Checked = False
+        Assert.True(PortIsFree())
+        list.Close()
+    End Sub
+
+    Private Shared Function PortIsFree() As Boolean
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Any, 51292)
+        Try
+            probe.Start()
+            probe.Stop()
+            Return True
+        Catch ex As Net.Sockets.SocketException
+            Return False
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub ADisconnectedUnitTakesOnlyItsOwnRowFromTheList()
+        Dim list As New FrmConnection
+        list.Show()
+        Dim first As New ClsConnectionInfo With {.ConnectionName = "127.0.0.1:5000"}
+        list.UpdateUI(0, first)
+        list.UpdateUI(0, New ClsConnectionInfo With {.ConnectionName = "127.0.0.1:50001"})
+        list.UpdateUI(1, first)
+        Assert.Equal({"127.0.0.1:50001"}, list.ListViewPorts.Items.Cast(Of ListViewItem).Where(Function(row) row.SubItems(1).Text = "IP").Select(Function(row) row.Text))
+        list.Close()
+    End Sub
 End Class
