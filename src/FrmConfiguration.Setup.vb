@@ -9,7 +9,7 @@ Partial Public Class FrmConfiguration
 
 #Region "FORM SETUP"
 
-    Private Sub FrmConfiguration_Leave(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub FrmConfiguration_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         Try
             'Is the active tab Diagnostics or MMI or Events?

@@ -8,7 +8,7 @@ Public Class FrmConnection
     Private log As New ClsLogging
 
 #Region "form functions"
-    Private Sub FrmConnection_Leave(sender As Object, e As EventArgs) Handles Me.Closing
+    Private Sub FrmConnection_Closing(sender As Object, e As EventArgs) Handles Me.Closing
         Listener.Dispose()
     End Sub
     Private Sub Connection_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -484,7 +484,7 @@ Public Class FrmConnection
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelUrl.LinkClicked
+    Private Sub LinkLabelUrl_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelUrl.LinkClicked
         Process.Start("www.telratix.com")
     End Sub
 #End Region
