@@ -12,7 +12,7 @@ Public Class ClsServer
 
     Private log As New ClsLogging
     Private LocalIP As String = "0.0.0.0"
-    Private DiagnosticsPort As UShort = "51292"
+    Private DiagnosticsPort As UShort = 51292
     Private _listener As Socket
     Private _thread As Thread
     Private _client As Socket
@@ -47,7 +47,7 @@ Public Class ClsServer
         Try
             _listener = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
 
-            localEndpoint = New IPEndPoint(IPAddress.Parse("0.0.0.0"), DiagnosticsPort)
+            localEndpoint = New IPEndPoint(IPAddress.Parse(LocalIP), DiagnosticsPort)
             _listener.Bind(localEndpoint)
             ' Up to 100 pending connections can queue before they are accepted.
             _listener.Listen(100)
@@ -81,8 +81,6 @@ Public Class ClsServer
                 'Encrypt connection
 
                 c2.Comm.EnableEncryption()
-
-                Dim DeviceAddedToVI As New ClsDeviceInfo
 
                 UpdateUI(c2)
 
