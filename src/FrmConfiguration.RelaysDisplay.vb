@@ -216,13 +216,13 @@ Partial Public Class FrmConfiguration
 
                 If MyDeviceInfo.ExtraFeatures <> EXTRA_FEATURES_EN54_21 Then
                     cbxFireAck.SelectedValue = 0
-                    lblFireAck.Text = lblFireAck.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblFireAck, Environment.NewLine & "(Not Available)", True)
                     lblFireAck.Enabled = False
                 Else
                     cbxFireAck.SelectedValue = 1
                     ' Removes the suffix the other branch adds, so the label recovers when a later
                     ' refresh finds mode 7.
-                    lblFireAck.Text = lblFireAck.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblFireAck, Environment.NewLine & "(Not Available)", False)
                     lblFireAck.Enabled = True
                 End If
 
@@ -231,61 +231,61 @@ Partial Public Class FrmConfiguration
                 If Features.WiFi Then
                     cbxWifiFault.Enabled = True
                     lblWifiFault.Enabled = True
-                    lblWifiFault.Text = lblWifiFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblWifiFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxWifiFault.Enabled = False
                     lblWifiFault.Enabled = False
-                    lblWifiFault.Text = lblWifiFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblWifiFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 If Features.GPRS Then
                     cbxUMTSFault.Enabled = True
                     lblUMTSFault.Enabled = True
-                    lblUMTSFault.Text = lblUMTSFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblUMTSFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxUMTSFault.Enabled = False
                     lblUMTSFault.Enabled = False
-                    lblUMTSFault.Text = lblUMTSFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblUMTSFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 If Features.Ethernet Then
                     cbxEthFault.Enabled = True
                     lblEthFault.Enabled = True
-                    lblEthFault.Text = lblEthFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblEthFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxEthFault.Enabled = False
                     lblEthFault.Enabled = False
-                    lblEthFault.Text = lblEthFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblEthFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 If Features.PSTN Then
                     cbxPSTNFault.Enabled = True
                     lblPSTNFault.Enabled = True
-                    lblPSTNFault.Text = lblPSTNFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblPSTNFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxPSTNFault.Enabled = False
                     lblPSTNFault.Enabled = False
-                    lblPSTNFault.Text = lblPSTNFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblPSTNFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 If Features.HasGeneralFaultRelay Then
                     cbxGeneralFault.Enabled = True
                     lblGeneralFault.Enabled = True
-                    lblGeneralFault.Text = lblGeneralFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblGeneralFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxGeneralFault.Enabled = False
                     lblGeneralFault.Enabled = False
-                    lblGeneralFault.Text = lblGeneralFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblGeneralFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 If Features.HasFTCFaultRelay Then
                     cbxFTCFault.Enabled = True
                     lblFTCFault.Enabled = True
-                    lblFTCFault.Text = lblFTCFault.Text.Replace(Environment.NewLine & "(Not Available)", "")
+                    ShowSuffix(lblFTCFault, Environment.NewLine & "(Not Available)", False)
                 Else
                     cbxFTCFault.Enabled = False
                     lblFTCFault.Enabled = False
-                    lblFTCFault.Text = lblFTCFault.Text.Replace(Environment.NewLine & "(Not Available)", "") & Environment.NewLine & "(Not Available)"
+                    ShowSuffix(lblFTCFault, Environment.NewLine & "(Not Available)", True)
                 End If
 
                 ' Each stored value must be one of the keys bound above; a relay excluded by the
@@ -417,32 +417,32 @@ Partial Public Class FrmConfiguration
                         CheckBoxRelayBInvert.Enabled = False
                     End If
                 Else
-                    CheckBoxRelayBInvert.Text = CheckBoxRelayBInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayBInvert, " (N/A)", True)
                 End If
                 If Features.number_of_Relays >= 3 Then
                     CheckBoxRelayCInvert.Enabled = True
                 Else
-                    CheckBoxRelayCInvert.Text = CheckBoxRelayCInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayCInvert, " (N/A)", True)
                 End If
                 If Features.number_of_Relays >= 4 Then
                     CheckBoxRelayDInvert.Enabled = True
                 Else
-                    CheckBoxRelayDInvert.Text = CheckBoxRelayDInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayDInvert, " (N/A)", True)
                 End If
                 If Features.number_of_Relays >= 5 Then
                     CheckBoxRelayEInvert.Enabled = True
                 Else
-                    CheckBoxRelayEInvert.Text = CheckBoxRelayEInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayEInvert, " (N/A)", True)
                 End If
                 If Features.number_of_Relays >= 6 Then
                     CheckBoxRelayFInvert.Enabled = True
                 Else
-                    CheckBoxRelayFInvert.Text = CheckBoxRelayFInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayFInvert, " (N/A)", True)
                 End If
                 If Features.number_of_Relays >= 7 Then
                     CheckBoxRelayGInvert.Enabled = True
                 Else
-                    CheckBoxRelayGInvert.Text = CheckBoxRelayGInvert.Text.Replace(" (N/A)", "") & " (N/A)"
+                    ShowSuffix(CheckBoxRelayGInvert, " (N/A)", True)
                 End If
                 ' RelayInverts holds one bit per relay, A in bit 0 (1) through G in bit 6 (64).
                 ' For example RelayInverts = 5 ticks A and C.
@@ -689,6 +689,13 @@ Partial Public Class FrmConfiguration
             ' Any failure is only logged, leaving the relay states partly updated.
             log.ErrorLogging(ex, "")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds the suffix to the control's text, or takes it off, once however often the page is shown.
+    ''' </summary>
+    Private Shared Sub ShowSuffix(control As Control, suffix As String, shown As Boolean)
+        control.Text = control.Text.Replace(suffix, "") & If(shown, suffix, "")
     End Sub
 #End Region
 
