@@ -166,9 +166,9 @@ Public Class FrmConnection
                         Dim item As ListViewItem = Nothing
 
                         For Each eachItem As ListViewItem In ListViewPorts.Items
-                            ' This is a substring test, so a USB row named "... (COM5)" already
-                            ' covers COM5 and no Serial duplicate is added.
-                            If eachItem.Text = sPort OrElse eachItem.Text.Contains("(" & sPort & ")") Then
+                            ' A USB row named "... (COM5)" already covers COM5, so no Serial
+                            ' duplicate is added.
+                            If RowIsFor(eachItem, sPort) Then
                                 item = eachItem
                                 Exit For
                             End If
@@ -428,7 +428,7 @@ Public Class FrmConnection
                 Dim lvs As New ListViewItem.ListViewSubItem
                 ' If several rows match, the last one is removed.
                 For Each item As ListViewItem In ListViewPorts.Items
-                    If item.Text = connection.ConnectionName OrElse item.Text.Contains("(" & connection.ConnectionName & ")") Then
+                    If RowIsFor(item, connection.ConnectionName) Then
                         lvi = item
                     End If
                 Next
@@ -450,7 +450,7 @@ Public Class FrmConnection
                 Dim lvs As New ListViewItem.ListViewSubItem
                 Dim lvs2 As New ListViewItem.ListViewSubItem
                 For Each item As ListViewItem In ListViewPorts.Items
-                    If item.Text = connection.ConnectionName OrElse item.Text.Contains("(" & connection.ConnectionName & ")") Then
+                    If RowIsFor(item, connection.ConnectionName) Then
                         item.SubItems(2).Text = "Connected"
                     End If
                 Next
@@ -460,10 +460,18 @@ Public Class FrmConnection
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A row stands for a port or connection when its text is the name, or holds it in parentheses
+    ''' as a USB row "X Adaptor (COM5)" does for COM5.
+    ''' </summary>
+    Private Shared Function RowIsFor(row As ListViewItem, name As String) As Boolean
+        Return row.Text = name OrElse row.Text.Contains("(" & name & ")")
+    End Function
+
     Public Sub UpdateUI_AccountName(name As String, ConnectionName As String)
         Try
             For Each Item As ListViewItem In ListViewPorts.Items
-                If Item.Text = ConnectionName OrElse Item.Text.Contains("(" & ConnectionName & ")") Then
+                If RowIsFor(Item, ConnectionName) Then
                     Dim Account_Name As New ListViewItem.ListViewSubItem
                     Account_Name.Text = name
                     ' This appends a subitem, so it lands in the Account Name column only when the
