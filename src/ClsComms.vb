@@ -602,7 +602,7 @@ Public Class ClsComms
                     Array.ConstrainedCopy(state.buffer, 0, message, 0, bytesReceived)
 
                     ' TCP Connection response, customised
-                    ProcessMessageThreaded(message)
+                    ProcessMessage(message)
 
                 End If
             Catch ex As Exception
@@ -624,7 +624,7 @@ Public Class ClsComms
                         Dim message(tcpClient.Available - 1) As Byte
                         ' Read the first batch of the TcpServer response bytes.
                         stream.Read(message, 0, tcpClient.Available)
-                        ProcessMessageThreaded(message)
+                        ProcessMessage(message)
 
                     Catch ex As Exception
                         Exit While
@@ -665,13 +665,10 @@ Public Class ClsComms
     End Sub
 #End Region
 #Region "Message Processing"
-    Private Sub ProcessMessageThreaded(ByVal bytes As Byte(), Optional ByVal ThreadName As String = "UpdateUI")
-        Dim t As New Thread(AddressOf ProcessMessage)
-        t.IsBackground = True
-        t.Name = ThreadName
-        t.Start(bytes)
-        t.Join()
-    End Sub
+    ''' <summary>
+    ''' Runs on the receiving callback itself, so chunks are decrypted and shown one at a time in
+    ''' the order they arrive: the RC4 stream must decrypt them in that order.
+    ''' </summary>
     Private Sub ProcessMessage(ByVal bytes As Byte())
         Dim message As String = ""
         'Decrypt if we need to (encrypted protocol)
